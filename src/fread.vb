@@ -1,0 +1,3 @@
+Public Class fread
+
+End Class

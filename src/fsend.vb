@@ -1,0 +1,3 @@
+Public Class fsend
+
+End Class
