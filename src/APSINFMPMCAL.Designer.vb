@@ -22,7 +22,7 @@ Partial Class APSINFMPMCAL
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.apFmPmDac = New apcontrol.apsmall()
+        Me.apFmPmDac = New apcontrol.apc_small()
         Me.btnFM = New System.Windows.Forms.Button()
         Me.btnPM = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -224,7 +224,7 @@ Partial Class APSINFMPMCAL
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents apFmPmDac As apcontrol.apsmall
+    Friend WithEvents apFmPmDac As apcontrol.apc_small
     Friend WithEvents btnFM As System.Windows.Forms.Button
     Friend WithEvents btnPM As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label

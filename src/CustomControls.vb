@@ -90,7 +90,7 @@ Partial Public Class PulmBitEditor
         firstBit = bitindex
 
     End Sub
-    Private Sub NumericUpDown1_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub NumericUpDown1_ValueChanged(sender As Object, e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         If scr Then Exit Sub
         showBinary(Convert.ToInt32(NumericUpDown1.Value))
     End Sub
@@ -154,9 +154,10 @@ Partial Public Class PulmBitEditor
             End If
         Next Obj
         scr = False
+        firstBit = sBit
     End Sub
 
-    Private Sub PulmBitsEditor_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub PulmBitsEditor_TextChanged(sender As Object, e As System.EventArgs) Handles PulmBitsEditor.TextChanged
         If scr Then Exit Sub
         Dim modString As String
         modString = System.Text.RegularExpressions.Regex.Replace(PulmBitsEditor.Text, "[^A-Fa-f0-9]", "")
@@ -181,6 +182,90 @@ Partial Public Class PulmBitEditor
 
     Public Delegate Sub callbackFct(str As String, start As Integer)
 
+    Private callback As callbackFct
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>Shows the editor with the bit pattern bits (its first startBit bits unused) and keeps the callback for OK.</summary>
+    Public Overloads Sub Show(ByVal owner As IWin32Window, ByVal callback As callbackFct, ByVal bits As String, ByVal startBit As Integer)
+        Me.callback = callback
+        scr = True
+        PulmBitsEditor.Text = BinToHex(bits)
+        scr = False
+        showBinString(bits, startBit)
+        Label7.Text = "Startbit= " & startBit.ToString()
+        Show(owner)
+    End Sub
+
+    ''' <summary>Each hex digit as 4 bits, most significant first: "A3" gives "10100011".</summary>
+    Public Shared Function HexToBin(ByVal hex As String) As String
+        Dim sb As New StringBuilder
+        For Each c In hex
+            sb.Append(Convert.ToString(Convert.ToInt32(c.ToString, 16), 2).PadLeft(4, "0"c))
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>Bits to upper-case hex, padded with zeros at the front to whole digits: "101" gives "5".</summary>
+    Public Shared Function BinToHex(ByVal bin As String) As String
+        Dim sb As New StringBuilder
+        bin = bin.PadLeft((bin.Length + 3) \ 4 * 4, "0"c)
+        For i = 0 To bin.Length - 4 Step 4
+            sb.Append(Convert.ToInt32(bin.Substring(i, 4), 2).ToString("X"))
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>Writes the visible bit buttons back into the hex text; hidden leading bits count as 0.</summary>
+    Private Sub binaryInput()
+        Dim bits(255) As Char
+        Dim last As Integer = 0
+        Dim byteindex As Integer = 1
+        For Each Obj As Control In Controls
+            If TypeOf Obj Is Panel Then
+                Dim ctr As Integer = 0
+                For Each Obj2 As Control In Obj.Controls
+                    If TypeOf Obj2 Is CheckBox Then
+                        Dim count = (8 - byteindex) * 32 + (32 - ctr)
+                        Dim btn As CheckBox = DirectCast(Obj2, CheckBox)
+                        bits(count - 1) = If(btn.Visible And btn.Checked, "1"c, "0"c)
+                        If btn.Visible Then last = Math.Max(last, count)
+                        ctr = ctr + 1
+                    End If
+                Next
+                byteindex = byteindex + 1
+            End If
+        Next
+        scr = True
+        PulmBitsEditor.Text = BinToHex(New String(bits, 0, last))
+        scr = False
+    End Sub
+
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+        Dim hex = System.Text.RegularExpressions.Regex.Replace(PulmBitsEditor.Text, "[^A-Fa-f0-9]", "")
+        If callback IsNot Nothing Then callback(HexToBin(hex), firstBit)
+        Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        Close()
+    End Sub
+
+    Private Sub ButtonClear_Click(sender As Object, e As EventArgs) Handles ButtonClear.Click
+        scr = True
+        For Each Obj As Control In Controls
+            If TypeOf Obj Is Panel Then
+                For Each btn In Obj.Controls.OfType(Of CheckBox)()
+                    btn.Checked = False
+                Next
+            End If
+        Next
+        scr = False
+        binaryInput()
+    End Sub
+
 End Class
 
 Public Class SerializationHelper
@@ -203,7 +288,7 @@ Public Class SerializationHelper
             storData(defaultApplicationPath)
         End If
         Dim DES As New Security.Cryptography.DESCryptoServiceProvider
-        Dim key As Byte() = Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
+        Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
         Using fStream As System.IO.Stream = System.IO.File.Open(pathToSerial, System.IO.FileMode.Open)
             Using cStream As System.IO.Stream = New Security.Cryptography.CryptoStream(fStream, DES.CreateDecryptor(key, dv), Security.Cryptography.CryptoStreamMode.Read)
                 Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
@@ -220,7 +305,7 @@ Public Class SerializationHelper
             pathToSerial = "gui_defaults.gds"
         End If
         Dim DES As New Security.Cryptography.DESCryptoServiceProvider
-        Dim key As Byte() = Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
+        Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
         Using fStream As System.IO.Stream = System.IO.File.Create(pathToSerial)
             Using cStream As System.IO.Stream = New Security.Cryptography.CryptoStream(fStream, DES.CreateEncryptor(key, dv), Security.Cryptography.CryptoStreamMode.Write)
                 Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
@@ -260,7 +345,7 @@ Public Class SerializationHelper
         Dim DES As New Security.Cryptography.DESCryptoServiceProvider
         ''// A 64 bit key and IV is required for this provider.
         ''// Set secret key For DES algorithm.
-        Dim key As Byte() = Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
+        Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
         Using fStream As System.IO.Stream = System.IO.File.Create(defaultFileName)
             Using cStream As System.IO.Stream = New Security.Cryptography.CryptoStream(fStream, DES.CreateEncryptor(key, dv), Security.Cryptography.CryptoStreamMode.Write)
                 Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter

@@ -156,6 +156,11 @@ Public Class serial_def
         PE3 = 3
         PE4 = 4
     End Enum
+    Enum ConType
+        TCPIP = APSINconntype.LAN_CONN
+        GPIB = APSINconntype.VISA_CONN
+        USB = APSINconntype.USB_CONN
+    End Enum
     Enum GPIB_def
         NO = 0
     End Enum

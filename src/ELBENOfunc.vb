@@ -23,7 +23,7 @@ Partial Public Class ElbeNo
     Shared DebugInhibitPoll As Boolean = False
 
 
-    Shared GuiSupplier As String = "Fabrikam"
+    Friend Shared GuiSupplier As String = "Fabrikam"
 
     ''' <summary>
     ''' Shared field initializers run in the order they are written, so this line must stay above

@@ -162,9 +162,9 @@ Partial Public Class ElbeNo
             End If
 
 
-            pbaplogo.BackgroundImage = My.Resources.blue_GARNOTIX_logo
+            pbaplogo.BackgroundImage = My.Resources.blue_BNC_logo
 
-            Me.Icon = My.Resources.IconGARNOTIX2sma
+            Me.Icon = My.Resources.IconBNC2sma
             pbaplogo.Size = New Size(73, 32)
 
             colorSelectedBackground = Color.MediumBlue
@@ -444,7 +444,7 @@ Partial Public Class ElbeNo
         End If
 
         lv1.Refresh()
-        markAP(apc.ConnectedIP(), True)
+        markAP(apc.ConnectedIP, True)
 
 
     End Sub

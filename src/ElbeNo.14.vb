@@ -2,8 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports Microsoft.Win32
-Imports AlroLor.helper.serialInterface
-Imports AlroLor.helper.serialData
+Imports ElbeNo.SerializationHelper
 
 Partial Public Class ElbeNo
     Inherits System.Windows.Forms.Form

@@ -253,12 +253,12 @@ Partial Public Class ElbeNo
 
     Private Sub ChirpCenterFreq_Change() _
         Handles ChirpCenterFreq.ValueChanged
-        Trace.WriteLine("-->ChirpCenterFreq_Change " + ChirpCenterFreq.GetVal.ToStr)
+        Trace.WriteLine("-->ChirpCenterFreq_Change " + APConv.ToStr(ChirpCenterFreq.GetVal))
         ' Start and stop are derived from centre and span. For example, centre 1000 MHz with span
         ' 200 MHz gives 900 to 1100 MHz. The readback comes in Hz and is divided by 1e6 in the
         ' callback.
-        apsin_puts("FREQ:STAR " + (ChirpCenterFreq.GetVal - ChirpFreqSpan.GetVal / 2).ToStr + "MHZ")
-        apsin_puts("FREQ:STOP " + (ChirpCenterFreq.GetVal + ChirpFreqSpan.GetVal / 2).ToStr + "MHZ")
+        apsin_puts("FREQ:STAR " + APConv.ToStr(ChirpCenterFreq.GetVal - ChirpFreqSpan.GetVal / 2) + "MHZ")
+        apsin_puts("FREQ:STOP " + APConv.ToStr(ChirpCenterFreq.GetVal + ChirpFreqSpan.GetVal / 2) + "MHZ")
         apc.AJob(New APQUERY("FREQ:CENT?", AddressOf chirFreqCentCb))
         chirpRestart()
 
@@ -266,8 +266,8 @@ Partial Public Class ElbeNo
 
     Private Sub ChirpFreqSpan_Change() _
         Handles ChirpFreqSpan.ValueChanged
-        apsin_puts("FREQ:STAR " + (ChirpCenterFreq.GetVal - ChirpFreqSpan.GetVal / 2).ToStr + "MHZ")
-        apsin_puts("FREQ:STOP " + (ChirpCenterFreq.GetVal + ChirpFreqSpan.GetVal / 2).ToStr + "MHZ")
+        apsin_puts("FREQ:STAR " + APConv.ToStr(ChirpCenterFreq.GetVal - ChirpFreqSpan.GetVal / 2) + "MHZ")
+        apsin_puts("FREQ:STOP " + APConv.ToStr(ChirpCenterFreq.GetVal + ChirpFreqSpan.GetVal / 2) + "MHZ")
         apc.AJob(New APQUERY("FREQ:SPAN?", AddressOf chirFreqSpanCb))
         chirpRestart()
 
@@ -277,9 +277,9 @@ Partial Public Class ElbeNo
         Handles ChirpSweTime.ValueChanged
         ' Any text other than "ms", including the micro-sign label, counts as microseconds.
         If Not chirTimeUnitSwitch.Text = "ms" Then
-            apsin_puts("CHIR:TIME " + ChirpSweTime.GetVal.ToStr + " US")
+            apsin_puts("CHIR:TIME " + APConv.ToStr(ChirpSweTime.GetVal) + " US")
         Else
-            apsin_puts("CHIR:TIME " + ChirpSweTime.GetVal.ToStr + " MS")
+            apsin_puts("CHIR:TIME " + APConv.ToStr(ChirpSweTime.GetVal) + " MS")
         End If
         apc.AJob(New APQUERY("CHIR:TIME?", AddressOf chirFreqTimeCb))
         chirpRestart()
@@ -460,10 +460,10 @@ Partial Public Class ElbeNo
         Dim a As Double
         a = ChirpSweTime.GetVal()
         If Not chirTimeUnitSwitch.Text = "ms" Then
-            apsin_puts("CHIR:TIME " + a.ToStr + "MS")
+            apsin_puts("CHIR:TIME " + APConv.ToStr(a) + "MS")
             chirTimeUnitSwitch.Text = "ms"
         Else
-            apsin_puts("CHIR:TIME " + a.ToStr + "US")
+            apsin_puts("CHIR:TIME " + APConv.ToStr(a) + "US")
             chirTimeUnitSwitch.Text = Replace("us", "u", Chr(&HB5))
         End If
         apc.AJob(New APQUERY("CHIR:TIME?", AddressOf chirFreqTimeCb))
@@ -573,7 +573,7 @@ Partial Public Class ElbeNo
         Apfreq1.SetVal(apfreq1b.GetVal(), True)
         ' The value is sent as text and then parsed back, so the display shows exactly the value
         ' the device was given.
-        Freq = apfreq1b.GetVal.ToStr
+        Freq = APConv.ToStr(apfreq1b.GetVal)
         apsin_puts("SOUR1:FREQ " + Freq, ReplaceID.FREQ)
         apfreq1b.SetVal(StrToD(Freq), True)
 
@@ -581,7 +581,7 @@ Partial Public Class ElbeNo
 
     Private Sub apfreq2_freqchange() Handles apfreq2.ValueChanged
 
-        Dim Freq2 = apfreq2.GetVal.ToStr
+        Dim Freq2 = APConv.ToStr(apfreq2.GetVal)
 
         ' Channel 2 commands are sent only on two-channel models.
         If isDual Then apsin_puts("SOUR2:FREQ " + Freq2, ReplaceID.FREQ)
@@ -593,7 +593,7 @@ Partial Public Class ElbeNo
         If cbPhaseLock.Checked Then Apphase2.SetVal(Apphase1b.GetVal - deltaApphase1_2, False)
 
 
-        Dim phase1 = Apphase1b.GetVal.ToStr
+        Dim phase1 = APConv.ToStr(Apphase1b.GetVal)
 
         apsin_puts("SOUR1:PHAS:ADJ " + phase1 + " DEG")
         Apphase1.SetVal(Apphase1b.GetVal, True)
@@ -603,7 +603,7 @@ Partial Public Class ElbeNo
 
     Private Sub Apphase2_changed() Handles Apphase2.ValueChanged
 
-        Dim phase2 = Apphase2.GetVal.ToStr
+        Dim phase2 = APConv.ToStr(Apphase2.GetVal)
 
         If isDual Then apsin_puts("SOUR2:PHAS:ADJ " + phase2 + " DEG")
 
@@ -733,6 +733,8 @@ Partial Public Class ElbeNo
         VOR = 8192
         ILS = 16384
         CHIRP = 32768
+        LIST_COMBI = LIST_POW Or LIST_FREQ
+        SWE_LIST = LIST_POW Or LIST_FREQ
 
 
     End Enum

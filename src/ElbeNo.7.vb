@@ -134,7 +134,7 @@ Partial Public Class ElbeNo
         Dim i As Integer
 
         For Each procThread In threads
-            procThread.Dispose()
+            procThread?.Dispose()
         Next
 
         ' killAll ends every process with this executable's name, including other running

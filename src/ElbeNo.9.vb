@@ -431,7 +431,7 @@ Partial Public Class ElbeNo
     Private Sub updateFmSensCb(ByVal result As ViStatus, ByVal rcvStr As String)
         ' Only external DC coupling uses this read-back. In any other mode a late reply is dropped
         ' and fmSens stays as it was.
-        If rbFmpmSourExt.Checked And rbFmCoupDc.Checked And result = Global.Ivi.Visa.Interop.ViStatus.VI_SUCCESS Then
+        If rbFmpmSourExt.Checked And rbFmCoupDc.Checked And result = ViStatus.VI_SUCCESS Then
             fmSens = APConv.StrToD(rcvStr)
             ' A read-back above the field maximum is halved, sent and queried again. Each callback
             ' round halves once more until the value fits the field.
@@ -776,7 +776,7 @@ Partial Public Class ElbeNo
     Private Sub PulmIntWidt_jumperror(ByVal status As ViStatus, ByVal rcvStr As String)
         ' Only the exact reply 0,"No error" counts as success. Any other reply, or a failed read,
         ' resends the value with the plain command.
-        If status = Ivi.Visa.Interop.ViStatus.VI_SUCCESS AndAlso rcvStr = "0,""No error""" Then
+        If status = ViStatus.VI_SUCCESS AndAlso rcvStr = "0,""No error""" Then
             If rbPSelectNorm.Checked Then
                 apc.AJob(New APQUERY("PULM:INT:PER?", New APQUERY.CallbackDel(AddressOf pulmintpercb)))
                 apc.AJob(New APQUERY("PULM:INT:WIDT?", New APQUERY.CallbackDel(AddressOf pulmintwidthcb)))
@@ -803,7 +803,7 @@ Partial Public Class ElbeNo
     Private Sub PulmIntPer_jumperror(ByVal status As ViStatus, ByVal rcvStr As String)
         ' Same rule as for width: anything but the exact no-error reply resends the period with
         ' the plain command.
-        If status = Ivi.Visa.Interop.ViStatus.VI_SUCCESS AndAlso rcvStr = "0,""No error""" Then
+        If status = ViStatus.VI_SUCCESS AndAlso rcvStr = "0,""No error""" Then
             apc.AJob(New APQUERY("PULM:INT:PER?", New APQUERY.CallbackDel(AddressOf pulmintpercb)))
             apc.AJob(New APQUERY("PULM:INT:WIDT?", New APQUERY.CallbackDel(AddressOf pulmintwidthcb)))
         Else

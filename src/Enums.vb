@@ -14,6 +14,7 @@ Public Enum FILEDIR As Integer
 End Enum
 
 Public Enum OPER_reg As Integer
+    NONE = 0
     OPER_SWE = 8
 End Enum
 
