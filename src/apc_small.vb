@@ -223,7 +223,7 @@ Public Class apc_small
                     g.FillPolygon(Brushes.Silver, {New Point(m - d, r.Bottom + 2), New Point(m + d, r.Bottom + 2), New Point(m, r.Bottom + 2 + d)})
                 End If
             End If
-            Using b As New SolidBrush(If(lead, Color.LightGray, fore))
+            Using b As New SolidBrush(If(lead And c.Key <> SIGN, Color.LightGray, fore))
                 g.DrawString(s, digitFont, b, r, sf)
             End Using
             If c.Key = 0 And _dFrac > 0 Then g.DrawString(".", digitFont, New SolidBrush(fore), r.Right - r.Width \ 6, r.Top)

@@ -1,0 +1,191 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>A stand-in instrument process (stubs/SignalGenerator) and a line-based link to it.</summary>
+Public Class StandIn
+    Implements IDisposable
+    Public Const Port As Integer = 5125
+    Public ReadOnly Host As String
+    Private proc As Process
+    Private client As TcpClient
+    Private reader As StreamReader
+
+    Public Shared ReadOnly BinDir As String = Path.GetDirectoryName(GetType(StandIn).Assembly.Location)
+
+    Public Sub New(host As String, Optional serial As String = "111-005000001-0001", Optional extra As String = "")
+        Me.Host = host
+        Dim exe = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "SignalGenerator", "bin", "Debug", "SignalGenerator.exe"))
+        proc = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --host {host} --port {Port} --serial {serial} --sweep-time 0.5 {extra}") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True})
+        If proc.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("the stand-in did not start on " & host) ' the banner: it listens now
+        client = New TcpClient(host, Port)
+        reader = New StreamReader(client.GetStream())
+    End Sub
+
+    Public Sub Send(cmd As String)
+        SyncLock Me
+            Dim b = Text.Encoding.UTF8.GetBytes(cmd & vbLf)
+            client.GetStream().Write(b, 0, b.Length)
+        End SyncLock
+    End Sub
+
+    Public Function Query(cmd As String) As String
+        SyncLock Me
+            Send(cmd)
+            Return reader.ReadLine()
+        End SyncLock
+    End Function
+
+    ''' <summary>How many commands starting with text the instrument has received.</summary>
+    Public Function Count(text As String) As Integer
+        Return CInt(Query("SIM:COUN? " & text))
+    End Function
+
+    Public Sub [Stop]()
+        If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill()
+        proc?.WaitForExit()
+        client?.Close()
+        proc = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        [Stop]()
+    End Sub
+End Class
+
+''' <summary>
+''' The program as a user starts it (its own Main, on a UI thread of its own), once for the whole
+''' test run, with the stand-in instrument on 127.0.0.1. Tests drive the main form through Invoke.
+''' </summary>
+Public Module Gui
+    Public Instrument As StandIn
+    Private uiThread As Thread
+
+    Public ReadOnly Property Form As ElbeNo.ElbeNo
+        Get
+            ' The program's default instance (My.Forms is per thread, so it is looked up among the open forms).
+            Return Application.OpenForms.OfType(Of ElbeNo.ElbeNo)().FirstOrDefault()
+        End Get
+    End Property
+
+    ''' <summary>Starts the stand-in and the program (once) and waits until its window is shown.</summary>
+    Public Sub Start()
+        If uiThread IsNot Nothing Then Exit Sub
+        Environment.SetEnvironmentVariable("AP_COMM_PORT", StandIn.Port.ToString())
+        Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
+        Environment.SetEnvironmentVariable("AP_COMM_VISA_HOST", "127.0.0.1")
+        Instrument = New StandIn("127.0.0.1")
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Instrument.Stop()
+        Dim main = GetType(ElbeNo.ElbeNo).Assembly.EntryPoint
+        uiThread = New Thread(Sub() main.Invoke(Nothing, If(main.GetParameters().Length = 0, Nothing, New Object() {New String() {}})))
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        WaitFor(Function() Form IsNot Nothing AndAlso Form.IsHandleCreated AndAlso UI(Function() Form.Visible), 60000)
+    End Sub
+
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Return CType(Form.Invoke(f), T)
+    End Function
+
+    Public Sub UI(a As Action)
+        Form.Invoke(a)
+    End Sub
+
+    ''' <summary>Runs a user action without waiting for it (it may open a modal dialog).</summary>
+    Public Sub Later(a As Action)
+        Form.BeginInvoke(a)
+    End Sub
+
+    Public Sub WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 10000, Optional what As String = "condition")
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Try
+                If cond() Then Exit Sub
+            Catch ex As Exception When sw.ElapsedMilliseconds < ms
+            End Try
+            If sw.ElapsedMilliseconds > ms Then Throw New TimeoutException("timed out waiting for " & what)
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>Lets queued UI work and the comm thread settle.</summary>
+    Public Sub Settle(Optional ms As Integer = 700)
+        Thread.Sleep(ms)
+        UI(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>Open forms other than the main form, e.g. a message box or a dialog.</summary>
+    Public Function Dialogs() As List(Of Form)
+        Return UI(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form AndAlso f.Visible).ToList())
+    End Function
+
+    ''' <summary>Waits for a modal dialog (e.g. a message box), returns all its text and closes it with the given answer.</summary>
+    Public Function Answer(Optional result As DialogResult = DialogResult.OK, Optional ms As Integer = 10000) As String
+        Dim dlg As Form = Nothing
+        WaitFor(Function()
+                    dlg = Dialogs().FirstOrDefault(Function(f) f.Modal)
+                    Return dlg IsNot Nothing
+                End Function, ms, "a dialog")
+        Dim text = UI(Function() dlg.Text & "|" & AllText(dlg))
+        UI(Sub()
+               dlg.DialogResult = result
+               dlg.Close()
+           End Sub)
+        Return text
+    End Function
+
+    Private Function AllText(c As Control) As String
+        Return String.Join("|", c.Controls.Cast(Of Control)().Select(Function(x) x.Text & AllText(x)).Where(Function(s) s <> ""))
+    End Function
+
+    ''' <summary>Connects the listed stand-in (row of host) with the Connect button, if not yet connected.</summary>
+    Public Sub Connect(Optional host As String = "127.0.0.1")
+        Start()
+        If UI(Function() Form.apc.connected()) Then Exit Sub
+        WaitFor(Function() UI(Function() Form.lv1.Items.Cast(Of ListViewItem)().Any(Function(i) i.SubItems(3).Text = host)), 15000, "the device list")
+        UI(Sub()
+               Dim item = Form.lv1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(3).Text = host)
+               item.Selected = True
+               Form.btnConnect.PerformClick()
+           End Sub)
+        WaitFor(Function() UI(Function() Form.apc.connected() AndAlso Form.apsinpoll IsNot Nothing), 15000, "the connection")
+        Settle(1500)
+    End Sub
+
+    Public Sub Disconnect()
+        If UI(Function() Form.apc.connected()) Then
+            UI(Sub() Form.btnConnect.PerformClick())
+            WaitFor(Function() Not UI(Function() Form.apc.connected()), 10000, "the disconnection")
+        End If
+    End Sub
+
+    ''' <summary>Presses a field's digit of weight 10^exponent up (1) or down (-1), as a click on its arrow does.</summary>
+    Public Sub StepField(field As ElbeNo.apc_small, exponent As Integer, dir As Integer)
+        UI(Sub() field.StepDigit(exponent, dir))
+    End Sub
+End Module
+
+''' <summary>Every test class that drives the program belongs to this collection.</summary>
+<CollectionDefinition("GUI")>
+Public Class GuiCollection
+    Implements ICollectionFixture(Of GuiFixture)
+End Class
+
+''' <summary>After the last test: disconnects and stops the program's device search loop (its one foreground thread), so the runner can end.</summary>
+Public Class GuiFixture
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Gui.Form Is Nothing Then Exit Sub
+        Gui.Disconnect()
+        UI(Sub()
+               If Gui.Form.getSearchIsRunning(0) Then Gui.Form.btnfind.PerformClick()
+           End Sub)
+        Gui.Instrument.Stop()
+    End Sub
+End Class
