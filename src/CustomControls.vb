@@ -211,7 +211,7 @@ Partial Public Class PulmBitEditor
     ''' <summary>Bits to upper-case hex, padded with zeros at the front to whole digits: "101" gives "5".</summary>
     Public Shared Function BinToHex(ByVal bin As String) As String
         Dim sb As New StringBuilder
-        bin = bin.PadLeft((bin.Length + 3) \ 4 * 4, "0"c)
+        bin = bin.PadLeft(((bin.Length + 3) \ 4) * 4, "0"c)
         For i = 0 To bin.Length - 4 Step 4
             sb.Append(Convert.ToInt32(bin.Substring(i, 4), 2).ToString("X"))
         Next

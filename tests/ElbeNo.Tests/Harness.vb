@@ -21,7 +21,7 @@ Public Class StandIn
         Me.Host = host
         Dim exe = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "SignalGenerator", "bin", "Debug", "SignalGenerator.exe"))
         proc = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --host {host} --port {Port} --serial {serial} --sweep-time 0.5 {extra}") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True})
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         If proc.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("the stand-in did not start on " & host) ' the banner: it listens now
         client = New TcpClient(host, Port)
         reader = New StreamReader(client.GetStream())
@@ -109,10 +109,18 @@ Public Module Gui
                 If cond() Then Exit Sub
             Catch ex As Exception When sw.ElapsedMilliseconds < ms
             End Try
-            If sw.ElapsedMilliseconds > ms Then Throw New TimeoutException("timed out waiting for " & what)
+            If sw.ElapsedMilliseconds > ms Then Throw New TimeoutException("timed out waiting for " & what & OpenDialogTexts())
             Thread.Sleep(50)
         Loop
     End Sub
+
+    Private Function OpenDialogTexts() As String
+        Try
+            Return String.Concat(Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form).Select(Function(f) " [open: " & f.Text & " " & AllText(f) & "]"))
+        Catch
+            Return ""
+        End Try
+    End Function
 
     ''' <summary>Lets queued UI work and the comm thread settle.</summary>
     Public Sub Settle(Optional ms As Integer = 700)
@@ -122,7 +130,7 @@ Public Module Gui
 
     ''' <summary>Open forms other than the main form, e.g. a message box or a dialog.</summary>
     Public Function Dialogs() As List(Of Form)
-        Return UI(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form AndAlso f.Visible).ToList())
+        Return UI(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form AndAlso f.Visible AndAlso Not f.IsDisposed).ToList())
     End Function
 
     ''' <summary>Waits for a modal dialog (e.g. a message box), returns all its text and closes it with the given answer.</summary>
@@ -149,20 +157,50 @@ Public Module Gui
         Start()
         If UI(Function() Form.apc.connected()) Then Exit Sub
         WaitFor(Function() UI(Function() Form.lv1.Items.Cast(Of ListViewItem)().Any(Function(i) i.SubItems(3).Text = host)), 15000, "the device list")
+        Reveal(Form.btnConnect)
         UI(Sub()
                Dim item = Form.lv1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(3).Text = host)
                item.Selected = True
-               Form.btnConnect.PerformClick()
            End Sub)
-        WaitFor(Function() UI(Function() Form.apc.connected() AndAlso Form.apsinpoll IsNot Nothing), 15000, "the connection")
-        Settle(1500)
+        Click(Form.btnConnect)
+        WaitFor(Function() UI(Function() Form.apc.connected() AndAlso Form.tabs.Enabled AndAlso Not Form.busyWin.Visible), 20000, "the connection")
+        Settle()
     End Sub
 
     Public Sub Disconnect()
         If UI(Function() Form.apc.connected()) Then
-            UI(Sub() Form.btnConnect.PerformClick())
+            Click(Form.btnConnect)
             WaitFor(Function() Not UI(Function() Form.apc.connected()), 10000, "the disconnection")
         End If
+    End Sub
+
+    ''' <summary>Brings the tab pages holding c to the front, as a user does before using it.</summary>
+    Public Sub Reveal(c As Control)
+        UI(Sub()
+               Dim p = c.Parent
+               While p IsNot Nothing
+                   If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
+                   p = p.Parent
+               End While
+           End Sub)
+    End Sub
+
+    ''' <summary>Clicks a button or menu item as a user does, without waiting for what it opens.</summary>
+    Public Sub Click(b As Object)
+        If TypeOf b Is Control Then Reveal(DirectCast(b, Control))
+        Later(Sub()
+                  If TypeOf b Is ToolStripItem Then DirectCast(b, ToolStripItem).PerformClick() Else DirectCast(b, IButtonControl).PerformClick()
+              End Sub)
+        Settle(300)
+    End Sub
+
+    ''' <summary>Ticks a radio button or sets a check box, as a click does.</summary>
+    Public Sub Check(b As ButtonBase, Optional value As Boolean = True)
+        Reveal(b)
+        UI(Sub()
+               If TypeOf b Is RadioButton Then DirectCast(b, RadioButton).Checked = value Else DirectCast(b, CheckBox).Checked = value
+           End Sub)
+        Settle(300)
     End Sub
 
     ''' <summary>Presses a field's digit of weight 10^exponent up (1) or down (-1), as a click on its arrow does.</summary>
@@ -182,10 +220,13 @@ Public Class GuiFixture
     Implements IDisposable
     Public Sub Dispose() Implements IDisposable.Dispose
         If Gui.Form Is Nothing Then Exit Sub
-        Gui.Disconnect()
-        UI(Sub()
-               If Gui.Form.getSearchIsRunning(0) Then Gui.Form.btnfind.PerformClick()
-           End Sub)
-        Gui.Instrument.Stop()
+        Try
+            Gui.Disconnect()
+        Finally
+            Gui.Instrument.Stop()
+            UI(Sub()
+                   If Gui.Form.getSearchIsRunning(0) Then Gui.Form.btnfind.PerformClick()
+               End Sub)
+        End Try
     End Sub
 End Class
