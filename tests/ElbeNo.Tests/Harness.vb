@@ -46,6 +46,11 @@ Public Class StandIn
         Return CInt(Query("SIM:COUN? " & text))
     End Function
 
+    ''' <summary>Freezes (True) or resumes the instrument process: a hung device that keeps its link open.</summary>
+    Public Sub Freeze(frozen As Boolean)
+        Process.Start("kill", If(frozen, "-STOP ", "-CONT ") & proc.Id).WaitForExit()
+    End Sub
+
     Public Sub [Stop]()
         If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill()
         proc?.WaitForExit()
@@ -64,6 +69,7 @@ End Class
 ''' </summary>
 Public Module Gui
     Public Instrument As StandIn
+    Public ReadOnly UIErrors As New List(Of Exception)
     Private uiThread As Thread
 
     Public ReadOnly Property Form As ElbeNo.ElbeNo
@@ -81,6 +87,12 @@ Public Module Gui
         Environment.SetEnvironmentVariable("AP_COMM_VISA_HOST", "127.0.0.1")
         Instrument = New StandIn("127.0.0.1")
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Instrument.Stop()
+        ' An exception on the UI thread would end the program (and with it this runner) through
+        ' Application.Exit and killprocess: it is kept instead, and fails the run at its end.
+        AddHandler Application.ThreadException, Sub(o, e)
+                                                     Console.Error.WriteLine("UI thread exception: " & e.Exception.ToString())
+                                                     If Not e.Exception.Message.Contains("GDI+") Then UIErrors.Add(e.Exception)
+                                                 End Sub
         Dim main = GetType(ElbeNo.ElbeNo).Assembly.EntryPoint
         uiThread = New Thread(Sub() main.Invoke(Nothing, If(main.GetParameters().Length = 0, Nothing, New Object() {New String() {}})))
         uiThread.SetApartmentState(ApartmentState.STA)
@@ -149,7 +161,9 @@ Public Module Gui
     End Function
 
     Private Function AllText(c As Control) As String
-        Return String.Join("|", c.Controls.Cast(Of Control)().Select(Function(x) x.Text & AllText(x)).Where(Function(s) s <> ""))
+        ' a message box draws its message itself: it is read from the box's string fields
+        Dim own = c.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String) AndAlso f.DeclaringType.Name = "MessageBoxForm").Select(Function(f) CStr(f.GetValue(c)))
+        Return String.Join("|", own.Concat(c.Controls.Cast(Of Control)().Select(Function(x) x.Text & AllText(x))).Where(Function(s) s <> ""))
     End Function
 
     ''' <summary>Connects the listed stand-in (row of host) with the Connect button, if not yet connected.</summary>
@@ -227,6 +241,49 @@ Public Class GuiFixture
             UI(Sub()
                    If Gui.Form.getSearchIsRunning(0) Then Gui.Form.btnfind.PerformClick()
                End Sub)
+        End Try
+        If Gui.UIErrors.Count > 0 Then Throw New AggregateException("exceptions on the UI thread", Gui.UIErrors)
+    End Sub
+End Class
+
+''' <summary>The program started as a process of its own, as ./start.sh does, for jobs that span a start or an exit.</summary>
+Public Class ProgramRun
+    Implements IDisposable
+    Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "elbeno-" & Guid.NewGuid().ToString("N"))
+    Public Proc As Process
+
+    Public Sub New()
+        Directory.CreateDirectory(DataDir)
+    End Sub
+
+    Public ReadOnly Property SettingsDir As String
+        Get
+            Return DataDir
+        End Get
+    End Property
+
+    Public Sub Start(findHosts As String)
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(StandIn.BinDir, "ElbeNo.exe") & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        psi.EnvironmentVariables("XDG_DATA_HOME") = DataDir
+        psi.EnvironmentVariables("AP_COMM_FIND_HOSTS") = findHosts
+        psi.EnvironmentVariables("AP_COMM_PORT") = StandIn.Port.ToString()
+        Proc = Process.Start(psi)
+        Proc.BeginOutputReadLine()
+        Proc.BeginErrorReadLine()
+    End Sub
+
+    ''' <summary>Sends keys to the program's window with xdotool, as a user types them.</summary>
+    Public Sub Keys(ParamArray keys As String())
+        Dim p = Process.Start(New ProcessStartInfo("xdotool", "search --sync --pid " & Proc.Id & " --name . windowactivate --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False})
+        p.WaitForExit()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Proc IsNot Nothing AndAlso Not Proc.HasExited Then Proc.Kill()
+        Try
+            Directory.Delete(DataDir, True)
+        Catch
         End Try
     End Sub
 End Class
