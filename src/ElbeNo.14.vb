@@ -178,7 +178,7 @@ Partial Public Class ElbeNo
     ''' </summary>
     Private Sub saveform()
         ' Starting from the stored structure keeps entries this method does not write, such as the
-        ' fsweep "del" and modulation "extpulse" entries that loadconfig reads. Nothing reaches
+        ' modulation "extpulse" entry that loadconfig reads. Nothing reaches
         ' disk until setSerialData at the end.
         Dim [structure] As guiSettingsSerial = getSerialData(my_application_path)
 
@@ -197,6 +197,7 @@ Partial Public Class ElbeNo
         writeToFile([structure], "fsweep", "stopf", ToStr(apfstopfreq.GetVal()))
         writeToFile([structure], "fsweep", "stepvalue", FrSwPo.Text)
         writeToFile([structure], "fsweep", "time", FrSwDwTi.Text)
+        writeToFile([structure], "fsweep", "del", FrSwOffT.Text)
         writeToFile([structure], "fsweep", "mode_linear", rblinear.Checked.ToString())
         writeToFile([structure], "fsweep", "mode_log", rblog.Checked.ToString())
         writeToFile([structure], "fsweep", "del_auto", cbSweDelAuto_tbFreq.Checked.ToString())
@@ -309,8 +310,7 @@ Partial Public Class ElbeNo
             apfstopfreq.SetVal(StrToD(readFromFile([structure], "fsweep", "stopf", ToStr(Me.APSINsettings.range_settings.FREQ_MAX))), False)
             FrSwPo.Text = readFromFile([structure], "fsweep", "stepvalue", ToStr(Me.APSINsettings.range_settings.LIST_LEN_MAX))
             FrSwDwTi.Text = readFromFile([structure], "fsweep", "time", "1")
-            ' This falls back to "0" whenever the stored file has no fsweep "del" entry; saveform
-            ' writes none.
+            ' This falls back to "0" when the stored file has no fsweep "del" entry yet.
             FrSwOffT.Text = readFromFile([structure], "fsweep", "del", "0")
             ' With Option Strict Off the string is converted to Boolean, so the default "1" gives
             ' checked and a stored "False" gives unchecked.
@@ -321,8 +321,8 @@ Partial Public Class ElbeNo
             rblog.Checked = Not rblinear.Checked
 
             '----power sweep----
-            apPowStar.SetVal(StrToI32(readFromFile([structure], "psweep", "startp", ToStr(Me.APSINsettings.range_settings.POW_MIN))), False)
-            apPowStop.SetVal(StrToI32(readFromFile([structure], "psweep", "stopp", ToStr(Me.APSINsettings.range_settings.POW_MAX))), False)
+            apPowStar.SetVal(StrToD(readFromFile([structure], "psweep", "startp", ToStr(Me.APSINsettings.range_settings.POW_MIN))), False)
+            apPowStop.SetVal(StrToD(readFromFile([structure], "psweep", "stopp", ToStr(Me.APSINsettings.range_settings.POW_MAX))), False)
             PwSwPo.Text = readFromFile([structure], "psweep", "stepvalue", "10")
             PwSwDwTi.Text = readFromFile([structure], "psweep", "time", "1")
             PwSwOfTi.Text = readFromFile([structure], "psweep", "del", "0")

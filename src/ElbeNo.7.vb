@@ -165,7 +165,7 @@ Partial Public Class ElbeNo
         killprocess(False)
     End Sub
 
-    Private Sub tabs_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
+    Private Sub tabs_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tabs.Selected
         ' Tab index 4 is the reference oscillator page. Reordering the tabs breaks these queries.
         If tabs.SelectedIndex = 4 Then
             apc.AJob(New APQUERY("ROSC:EXT:FREQ?", AddressOf QueryRefFreqCallback))

@@ -573,6 +573,15 @@ Partial Public Class ElbeNo
         netconfig()
     End Sub
 
+    Private Sub GPIBConf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GPIBConf.Click
+        Dim gpibDlg As New GPIBDialog
+        gpibDlg.Show(Me)
+    End Sub
+
+    Private Sub restarttool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles restarttool.Click
+        RestartSub()
+    End Sub
+
     Private Sub btnreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreset.Click
         reset()
     End Sub

@@ -900,7 +900,7 @@ ErrorHand:
         apsin_puts("AM:DEPT " & APConv.ToStr(CInt(apAmDept.GetVal)) & "PCT", ReplaceID.AM_DEPT)
     End Sub
 
-    Private Sub apAmSens_ValueChanged()
+    Private Sub apAmSens_ValueChanged() Handles apAmSens.ValueChanged
         apsin_puts("AM:SENS " & APConv.ToStr(apAmSens.GetVal / 100), ReplaceID.AM_SENS)
     End Sub
 

@@ -8,7 +8,7 @@ Public Class ConnectionTests
         Assert.True(UI(Function() Form.Visible))
         WaitFor(Function() UI(Function() Form.lv1.Items.Count) > 0, 15000, "a listed instrument")
         Dim row = UI(Function() Form.lv1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
-        Assert.Equal({"APSIN6010", "111-005000001-0001", "127.0.0.1"}, row.Skip(1).Take(3).ToArray())
+        Assert.Equal({"APSIN6010", "111-005000011-0001", "127.0.0.1"}, row.Skip(1).Take(3).ToArray())
     End Sub
 
     <Fact>
@@ -125,7 +125,7 @@ Public Class ConnectionTests
             ElbeNo.SerializationHelper.storData(run.SettingsDir)
             Dim data = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
             ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
-            ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000001-0001")
+            ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000011-0001")
             ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
             run.Start("127.0.0.3")
             WaitFor(Function() dev.Count("SYST:COMM:SOCK:ECHO OFF") = 1, 30000, "the automatic connection")

@@ -17,7 +17,7 @@ Public Class StandIn
 
     Public Shared ReadOnly BinDir As String = Path.GetDirectoryName(GetType(StandIn).Assembly.Location)
 
-    Public Sub New(host As String, Optional serial As String = "111-005000001-0001", Optional extra As String = "")
+    Public Sub New(host As String, Optional serial As String = "111-005000011-0001", Optional extra As String = "")
         Me.Host = host
         Dim exe = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "SignalGenerator", "bin", "Debug", "SignalGenerator.exe"))
         proc = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --host {host} --port {Port} --serial {serial} --sweep-time 0.5 {extra}") With {
@@ -191,7 +191,7 @@ Public Module Gui
     ''' <summary>Brings the tab pages holding c to the front, as a user does before using it.</summary>
     Public Sub Reveal(c As Control)
         UI(Sub()
-               Dim p = c.Parent
+               Dim p = c
                While p IsNot Nothing
                    If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
                    p = p.Parent

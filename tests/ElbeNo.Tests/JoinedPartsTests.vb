@@ -1,0 +1,86 @@
+Imports System.Reflection
+
+''' <summary>J15, J20, J39, J45, J12: the parts that nothing started, and the settings keys.</summary>
+<Collection("GUI")>
+Public Class JoinedPartsTests
+
+    <Fact>
+    Public Sub GpibButton_OpensTheDialogThatStoresTheAddress()
+        Connect()
+        Assert.True(UI(Function() Form.GPIBConf.Enabled)) ' serial character 11 is '1'
+        Click(Form.GPIBConf)
+        Dim dlg As ElbeNo.GPIBDialog = Nothing
+        WaitFor(Function()
+                    dlg = Dialogs().OfType(Of ElbeNo.GPIBDialog)().FirstOrDefault()
+                    Return dlg IsNot Nothing
+                End Function, 5000, "the GPIB dialog")
+        UI(Sub()
+               dlg.TextBox1.Text = "7"
+               dlg.btnGPIBSave.PerformClick()
+           End Sub)
+        WaitFor(Function() Instrument.Query("SYST:COMM:GPIB:ADDR?") = """7""", 3000, "the stored address")
+    End Sub
+
+    <Fact>
+    Public Sub RestartControllerButton_ConfirmsSendsRstAndCloses()
+        Connect()
+        Dim before = Instrument.Count("*RST")
+        Click(Form.restarttool)
+        Assert.Contains("Do you want to restart the Controller?", Answer(DialogResult.Yes))
+        WaitFor(Function() Not UI(Function() Form.apc.connected()), 5000, "the closed link")
+        Assert.Equal(before + 1, Instrument.Count("*RST"))
+    End Sub
+
+    <Fact>
+    Public Sub AmSensitivity_IsSentOnEachEdit()
+        Connect()
+        UI(Sub() Form.apAmSens.SetVal(50, False))
+        WaitFor(Function() Instrument.Query("AM:SENS?") = "0.5", 3000, "AM:SENS 0.5")
+        StepField(Form.apAmSens, 1, 1)
+        WaitFor(Function() Instrument.Query("AM:SENS?") = "0.6", 3000, "AM:SENS 0.6")
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.1", "111-005000011-0001")>
+    <InlineData("127.0.0.2", "111-005000004-0001")>
+    Public Sub ReferenceTab_IsIndex4AndRereadsTheInstrumentOnEntry(host As String, serial As String)
+        Dim second = If(host = "127.0.0.1", Nothing, New StandIn(host, serial))
+        Try
+            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
+            Gui.Start()
+            Disconnect()
+            Click(Form.toolfind)
+            Connect(host)
+            Dim dev = If(second, Instrument)
+            Reveal(Form.tbCW)
+            dev.Send("ROSC:OUTP ON")
+            dev.Send("SOUR2:ROSC:OUTP ON")
+            Reveal(Form.tbreference)
+            Assert.Equal(4, UI(Function() Form.tabs.SelectedIndex))
+            WaitFor(Function() UI(Function() Form.rbRefOutp10.Checked), 3000, "the reference output read on entry")
+            If second IsNot Nothing Then WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
+            Disconnect()
+        Finally
+            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
+            second?.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Settings_KeepTheFrequencySweepOffTimeAndAFractionalSweepPower()
+        Connect()
+        Dim call_ = Sub(name As String) UI(Sub() GetType(ElbeNo.ElbeNo).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Nothing))
+        UI(Sub()
+               Form.FrSwOffT.Text = "7"
+               Form.apPowStar.SetVal(-10.5, True)
+           End Sub)
+        call_("saveform")
+        UI(Sub()
+               Form.FrSwOffT.Text = "1"
+               Form.apPowStar.SetVal(0, True)
+           End Sub)
+        call_("loadconfig")
+        Assert.Equal("7", UI(Function() Form.FrSwOffT.Text))
+        Assert.Equal(-10.5, UI(Function() Form.apPowStar.GetVal()))
+    End Sub
+End Class
