@@ -224,7 +224,7 @@ Partial Public Class ElbeNo
                 End If
             End If
         Else 'open connection from address textbox
-            openSpecificAddress(IPAddr)
+            If openSpecificAddress(IPAddr) < 0 Then Return -1
         End If
         Return 1
     End Function

@@ -70,6 +70,7 @@ End Class
 Public Module Gui
     Public Instrument As StandIn
     Public ReadOnly UIErrors As New List(Of Exception)
+    Public ReadOnly HelpViewer As String = Path.Combine(Path.GetTempPath(), "elbeno-help-" & Process.GetCurrentProcess().Id)
     Private uiThread As Thread
 
     Public ReadOnly Property Form As ElbeNo.ElbeNo
@@ -81,10 +82,23 @@ Public Module Gui
 
     ''' <summary>Starts the stand-in and the program (once) and waits until its window is shown.</summary>
     Public Sub Start()
-        If uiThread IsNot Nothing Then Exit Sub
+        If uiThread IsNot Nothing Then
+            ' a dialog left open by an earlier test would block this one
+            UI(Sub()
+                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Form AndAlso x.Visible AndAlso x.Modal).ToList()
+                       f.DialogResult = DialogResult.Cancel
+                       f.Close()
+                   Next
+               End Sub)
+            Exit Sub
+        End If
         Environment.SetEnvironmentVariable("AP_COMM_PORT", StandIn.Port.ToString())
         Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
         Environment.SetEnvironmentVariable("AP_COMM_VISA_HOST", "127.0.0.1")
+        ' Mono hands a help address to the program named by MONO_HELP_VIEWER: here one that notes it.
+        File.WriteAllText(HelpViewer, "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & HelpViewer & ".log""" & vbLf)
+        Process.Start("chmod", "+x """ & HelpViewer & """").WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", HelpViewer)
         Instrument = New StandIn("127.0.0.1")
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Instrument.Stop()
         ' An exception on the UI thread would end the program (and with it this runner) through
@@ -208,6 +222,22 @@ Public Module Gui
         Settle(300)
     End Sub
 
+    ''' <summary>A key pressed in the main window (F1, F2, F3, F9, Esc), without waiting for what it opens.</summary>
+    Public Sub Key(k As Keys)
+        Later(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {New KeyEventArgs(k)}))
+        Settle(300)
+    End Sub
+
+    ''' <summary>Waits for an open window of type T (a dialog of the program).</summary>
+    Public Function Window(Of T As Form)(Optional ms As Integer = 5000) As T
+        Dim w As T = Nothing
+        WaitFor(Function()
+                    w = Dialogs().OfType(Of T)().LastOrDefault()
+                    Return w IsNot Nothing
+                End Function, ms, "a " & GetType(T).Name & " window")
+        Return w
+    End Function
+
     ''' <summary>Ticks a radio button or sets a check box, as a click does.</summary>
     Public Sub Check(b As ButtonBase, Optional value As Boolean = True)
         Reveal(b)
@@ -262,9 +292,18 @@ Public Class ProgramRun
         End Get
     End Property
 
+    Private xserver As Process
+    Private display As String
+
+    ''' <summary>Starts the program on an X display of its own, so that keys sent to it reach no other window.</summary>
     Public Sub Start(findHosts As String)
+        Dim n = 200 + Process.GetCurrentProcess().Id Mod 100
+        display = ":" & n
+        xserver = Process.Start(New ProcessStartInfo("Xvfb", display & " -screen 0 1280x1024x24 -nolisten tcp") With {.UseShellExecute = False, .RedirectStandardError = True})
+        WaitFor(Function() File.Exists("/tmp/.X11-unix/X" & n), 10000, "the X display")
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(StandIn.BinDir, "ElbeNo.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        psi.EnvironmentVariables("DISPLAY") = display
         psi.EnvironmentVariables("XDG_DATA_HOME") = DataDir
         psi.EnvironmentVariables("AP_COMM_FIND_HOSTS") = findHosts
         psi.EnvironmentVariables("AP_COMM_PORT") = StandIn.Port.ToString()
@@ -274,13 +313,16 @@ Public Class ProgramRun
     End Sub
 
     ''' <summary>Sends keys to the program's window with xdotool, as a user types them.</summary>
-    Public Sub Keys(ParamArray keys As String())
-        Dim p = Process.Start(New ProcessStartInfo("xdotool", "search --sync --pid " & Proc.Id & " --name . windowactivate --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False})
+    Public Sub Keys(title As String, ParamArray keys As String())
+        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ windowfocus --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False}
+        psi.EnvironmentVariables("DISPLAY") = display
+        Dim p = Process.Start(psi)
         p.WaitForExit()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Proc IsNot Nothing AndAlso Not Proc.HasExited Then Proc.Kill()
+        If xserver IsNot Nothing AndAlso Not xserver.HasExited Then xserver.Kill()
         Try
             Directory.Delete(DataDir, True)
         Catch
