@@ -584,7 +584,9 @@ Partial Public Class ElbeNo
         Dim Freq2 = APConv.ToStr(apfreq2.GetVal)
 
         ' Channel 2 commands are sent only on two-channel models.
-        If isDual Then apsin_puts("SOUR2:FREQ " + Freq2, ReplaceID.FREQ)
+        ' No ReplaceID.FREQ here: a locked channel 1 change queues SOUR1:FREQ with that ID right
+        ' after this, and would overwrite this channel 2 command in the queue.
+        If isDual Then apsin_puts("SOUR2:FREQ " + Freq2)
 
     End Sub
 

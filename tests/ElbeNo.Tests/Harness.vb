@@ -83,11 +83,15 @@ Public Module Gui
     ''' <summary>Starts the stand-in and the program (once) and waits until its window is shown.</summary>
     Public Sub Start()
         If uiThread IsNot Nothing Then
-            ' a dialog left open by an earlier test would block this one
+            ' a window left open by an earlier test would get in the way of this one
             UI(Sub()
-                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Form AndAlso x.Visible AndAlso x.Modal).ToList()
-                       f.DialogResult = DialogResult.Cancel
-                       f.Close()
+                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot Form AndAlso x IsNot Form.busyWin AndAlso x.Visible).ToList()
+                       If f.Modal Then
+                           f.DialogResult = DialogResult.Cancel
+                           f.Close()
+                       Else
+                           f.Hide()
+                       End If
                    Next
                End Sub)
             Exit Sub
@@ -202,6 +206,11 @@ Public Module Gui
         End If
     End Sub
 
+    ''' <summary>Waits while the program's busy window is up: it disables the tabs, as a user sees.</summary>
+    Public Sub Idle()
+        WaitFor(Function() Not UI(Function() Form.busyWin.Visible), 15000, "the busy window to close")
+    End Sub
+
     ''' <summary>Brings the tab pages holding c to the front, as a user does before using it.</summary>
     Public Sub Reveal(c As Control)
         UI(Sub()
@@ -215,6 +224,7 @@ Public Module Gui
 
     ''' <summary>Clicks a button or menu item as a user does, without waiting for what it opens.</summary>
     Public Sub Click(b As Object)
+        Idle()
         If TypeOf b Is Control Then Reveal(DirectCast(b, Control))
         Later(Sub()
                   If TypeOf b Is ToolStripItem Then DirectCast(b, ToolStripItem).PerformClick() Else DirectCast(b, IButtonControl).PerformClick()
@@ -226,6 +236,28 @@ Public Module Gui
     Public Sub Key(k As Keys)
         Later(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {New KeyEventArgs(k)}))
         Settle(300)
+    End Sub
+
+    ''' <summary>Types a path into the open file dialog and presses its Save / Open button.</summary>
+    Public Sub ChooseFile(path As String)
+        Dim dlg As Form = Nothing
+        WaitFor(Function()
+                    dlg = Dialogs().FirstOrDefault(Function(f) f.Modal)
+                    Return dlg IsNot Nothing
+                End Function, 5000, "the file dialog")
+        UI(Sub()
+               Dim all = New List(Of Control)
+               Dim walk As Action(Of Control) = Sub(c)
+                                                    all.Add(c)
+                                                    For Each x As Control In c.Controls
+                                                        walk(x)
+                                                    Next
+                                                End Sub
+               walk(dlg)
+               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+               all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Open").PerformClick()
+           End Sub)
+        Settle()
     End Sub
 
     ''' <summary>Waits for an open window of type T (a dialog of the program).</summary>
@@ -240,6 +272,7 @@ Public Module Gui
 
     ''' <summary>Ticks a radio button or sets a check box, as a click does.</summary>
     Public Sub Check(b As ButtonBase, Optional value As Boolean = True)
+        Idle()
         Reveal(b)
         UI(Sub()
                If TypeOf b Is RadioButton Then DirectCast(b, RadioButton).Checked = value Else DirectCast(b, CheckBox).Checked = value

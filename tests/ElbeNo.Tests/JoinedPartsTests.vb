@@ -45,9 +45,9 @@ Public Class JoinedPartsTests
     <InlineData("127.0.0.2", "111-005000004-0001")>
     Public Sub ReferenceTab_IsIndex4AndRereadsTheInstrumentOnEntry(host As String, serial As String)
         Dim second = If(host = "127.0.0.1", Nothing, New StandIn(host, serial))
+        Gui.Start()
         Try
             Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
-            Gui.Start()
             Disconnect()
             Click(Form.toolfind)
             Connect(host)

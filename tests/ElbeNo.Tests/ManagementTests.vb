@@ -180,28 +180,6 @@ End Class
 <Collection("GUI")>
 Public Class ConfigFileTests
 
-    ''' <summary>Types a path into the open file dialog and presses its Save / Open button.</summary>
-    Private Sub ChooseFile(path As String)
-        Dim dlg As Form = Nothing
-        WaitFor(Function()
-                    dlg = Dialogs().FirstOrDefault(Function(f) f.Modal)
-                    Return dlg IsNot Nothing
-                End Function, 5000, "the file dialog")
-        UI(Sub()
-               Dim all = New List(Of Control)
-               Dim walk As Action(Of Control) = Sub(c)
-                                                    all.Add(c)
-                                                    For Each x As Control In c.Controls
-                                                        walk(x)
-                                                    Next
-                                                End Sub
-               walk(dlg)
-               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-               all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Open").PerformClick()
-           End Sub)
-        Settle()
-    End Sub
-
     <Fact>
     Public Sub ExportThenImport_RestoresTheSettings_ABadFileTakesTheErrorPath()
         Connect()
