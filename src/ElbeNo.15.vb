@@ -747,6 +747,7 @@ Partial Public Class ElbeNo
             ' When compareFirmwareVersion returns True against "0.4.33", the upload is refused.
             If compareFirmwareVersion(device_list.Device(device_list.getConDev).FirmwareVersion, "0.4.33") Then
                 MsgBox("Please update firmware first!")
+                apsinpoll.resu()
                 Exit Sub
             End If
             If opf1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -758,6 +759,8 @@ Partial Public Class ElbeNo
                     APSINcomm.COMobj.set_timeout_ms(apc.sock_id, 6000)
                     apc.AJob(New WRITEFILETOFILE("diag:cal:write", file, ProgressObj, AddressOf sendCalCallback))
                 End If
+            Else
+                apsinpoll.resu()
             End If
         Else
             connectionerror()
@@ -793,6 +796,7 @@ Partial Public Class ElbeNo
         If apc.connected() Then
             If compareFirmwareVersion(device_list.Device(device_list.getConDev).FirmwareVersion, "0.4.33") Then
                 MsgBox("Please update firmware first!")
+                apsinpoll.resu()
                 Exit Sub
             End If
             If sfd1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -817,6 +821,7 @@ Partial Public Class ElbeNo
         If apc.connected() Then
             If compareFirmwareVersion(device_list.Device(device_list.getConDev).FirmwareVersion, "0.4.33") Then
                 MsgBox("Please update firmware first!")
+                apsinpoll.resu()
                 Exit Sub
             End If
             If opf1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -828,6 +833,8 @@ Partial Public Class ElbeNo
                     ' are the same.
                     apc.AJob(New WRITEFILETOFILE("diag:lut:write", file, ProgressObj, AddressOf sendCalCallback))
                 End If
+            Else
+                apsinpoll.resu()
             End If
         Else
             connectionerror()

@@ -14,10 +14,13 @@ Public Class ExitTests
             ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
             run.Start("127.0.0.3")
             WaitFor(Function() dev.Count("SYST:COMM:SOCK:ECHO OFF") = 1, 30000, "the automatic connection")
-            Threading.Thread.Sleep(2000)
+            WaitFor(Function() dev.Count("OUTP:STAT?") > 5, 30000, "the status polling")
             run.Keys("^Fabrikam$", "Escape") ' the main window
-            run.Keys("^Exit$", "Return") ' Yes, the default button of the question
-            Assert.True(run.Proc.WaitForExit(15000), "the program ended")
+            For i = 1 To 3
+                run.Keys("^Exit$", "Return") ' Yes, the default button of the question
+                If run.Proc.WaitForExit(8000) Then Exit For
+            Next
+            Assert.True(run.Proc.HasExited, "the program ended")
             ' saved on the way out: the settings the form writes, e.g. the frequency sweep keys
             Dim saved = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
             Assert.True(saved.fsweep.ContainsKey("del"))

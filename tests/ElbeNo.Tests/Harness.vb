@@ -255,7 +255,8 @@ Public Module Gui
                                                 End Sub
                walk(dlg)
                all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-               all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Open").PerformClick()
+               Dim ok = all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Open")
+               Later(Sub() ok.PerformClick())
            End Sub)
         Settle()
     End Sub

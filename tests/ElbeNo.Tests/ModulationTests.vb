@@ -98,4 +98,17 @@ Public Class ModulationTests
         Click(Form.btnLfoStat)
         WaitFor(Function() Instrument.Query("LFO:STAT?") = "0", 3000, "LFO off")
     End Sub
+    <Fact>
+    Public Sub StatusPolling_ReferenceLockFollowsTheInstrument_WithoutTheDebugGui()
+        Connect()
+        Check(Form.rbRefInt)
+        Check(Form.rbRefExt)
+        WaitFor(Function() Instrument.Query("ROSC:SOUR?") = "EXT", 3000, "ROSC:SOUR EXT")
+        Instrument.Send("STAT:QUES:COND 32")
+        WaitFor(Function() UI(Function() Form.lbllock.Text).Contains("Not"), 3000, "not locked")
+        Instrument.Send("STAT:QUES:COND 0")
+        WaitFor(Function() Not UI(Function() Form.lbllock.Text).Contains("Not"), 3000, "locked")
+        Check(Form.rbRefInt)
+        WaitFor(Function() Instrument.Query("ROSC:SOUR?") = "INT", 3000, "ROSC:SOUR INT")
+    End Sub
 End Class

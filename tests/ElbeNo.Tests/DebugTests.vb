@@ -1,0 +1,157 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' J49-J61: the debug tab "X" and the status polling. The debug GUI is entered as the program
+''' enters it at its start: from its own stored state (tool/lastTab in gui_defaults.gds, written
+''' here), read by lookForDebugMode. F3 leaves it again.
+''' </summary>
+<Collection("GUI")>
+Public Class DebugTests
+    Implements IClassFixture(Of DebugGui)
+
+    Private Shared Sub WithDebugGui(body As Action)
+        Connect()
+        Assert.True(UI(Function() Form.tabs.TabPages.Contains(Form.TabPageDebug)))
+        body()
+    End Sub
+
+    Private Shared Function Polls() As Integer
+        Return Instrument.Count("OUTP:STAT?")
+    End Function
+
+    <Fact>
+    Public Sub DirectAndInteractiveScpi_SendReadQuery()
+        WithDebugGui(Sub()
+                         UI(Sub() Form.TextBox9.Text = "FREQ 3.5GHZ")
+                         Click(Form.btnDebugSendCmd)
+                         WaitFor(Function() Instrument.Query("FREQ?") = "3500000000", 3000, "the direct command")
+                         UI(Sub() Form.tbCommand.Text = "*IDN?")
+                         Click(Form.btnQuery)
+                         WaitFor(Function() UI(Function() Form.tbAnswer.Text).Contains("111-005000011-0001"), 3000, "the query answer")
+                         UI(Sub() Form.tbCommand.Text = "POW -7")
+                         Click(Form.btnSend)
+                         WaitFor(Function() Instrument.Query("POW?") = "-7", 3000, "the sent line")
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PausePolling_StopsAndResumesTheStatusQueries_ReadoutsShow()
+        WithDebugGui(Sub()
+                         WaitFor(Function() UI(Function() Form.lblctmp.Text).Contains("41.5"), 5000, "the controller temperature")
+                         WaitFor(Function() UI(Function() Form.lblADCVal.Text) = "2.5002 V", 5000, "the ADC value (8192 of 16383 at 5 V)")
+                         Click(Form.btnDisablePolling)
+                         Settle(700)
+                         Dim n = Polls()
+                         Settle(1000)
+                         Assert.Equal(n, Polls())
+                         Click(Form.btnDisablePolling)
+                         WaitFor(Function() Polls() > n, 3000, "polling again")
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PollSystErr_DrainsTheErrorQueue()
+        WithDebugGui(Sub()
+                         Check(Form.cbPollSystErr, True)
+                         Instrument.Send("SIM:ERR -113,""Undefined header""")
+                         Instrument.Send("SIM:ERR -222,""Data out of range""")
+                         WaitFor(Function() Instrument.Query("SYST:ERR?") = "0,""No error""", 5000, "the drained queue")
+                         Check(Form.cbPollSystErr, False)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SerialNumberAlcAndExternalAttenuator_AreSent()
+        WithDebugGui(Sub()
+                         UI(Sub()
+                                Form.tbSerialNo_a.Text = "111"
+                                Form.tbSerialNo_b.Text = "005000011"
+                                Form.tbSerialNo_c.Text = "0002"
+                            End Sub)
+                         Click(Form.btnDbgSendSerialno)
+                         WaitFor(Function() Instrument.Count("DIAG:SN 111-005000011-0001,111-005000011-0002") = 1, 3000, "DIAG:SN")
+                         Click(Form.btnPowAlcDebug)
+                         WaitFor(Function() Instrument.Query("POW:ALC?") = "0", 3000, "POW:ALC OFF")
+                         Click(Form.btnPowAlcDebug)
+                         WaitFor(Function() Instrument.Query("POW:ALC?") = "1", 3000, "POW:ALC ON")
+                         Check(Form.cbEattLineA, True)
+                         Click(Form.Button2)
+                         WaitFor(Function() Instrument.Count("DIAG:EATT:LINE") > 0, 3000, "DIAG:EATT:LINE")
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalibrationTable_UploadsAsABlock_DownloadsIntoAFile_RawBlocksToo()
+        WithDebugGui(Sub()
+                         Dim table = Path.GetTempFileName()
+                         File.WriteAllText(table, "0;1;2" & vbLf & "3;4;5" & vbLf)
+                         Click(Form.btnCalUpload)
+                         ChooseFile(table)
+                         WaitFor(Function() Instrument.Query("SIM:BLOB? diag:cal:write").StartsWith("12,"), 5000, "the stored table")
+                         Assert.True(Instrument.Count("syst:err:all?") > 0)
+                         Dim back = Path.Combine(Path.GetTempPath(), "elbeno-cal-" & Guid.NewGuid().ToString("N") & ".csv")
+                         Click(Form.btnCalDownload)
+                         ChooseFile(back)
+                         WaitFor(Function() File.ReadAllText(back) = File.ReadAllText(table), 5000, "the downloaded table")
+                         UI(Sub()
+                                Form.tbFileTransferCommand.Text = "diag:lut:write"
+                                Form.tbFileTransferFile.Text = table
+                            End Sub)
+                         Click(Form.btnSendFile)
+                         WaitFor(Function() Instrument.Query("SIM:BLOB? diag:lut:write").StartsWith("12,"), 5000, "the raw block")
+                         File.Delete(back)
+                         UI(Sub()
+                                Form.tbFileTransferCommand.Text = "diag:cal:read?"
+                                Form.tbFileTransferFile.Text = back
+                            End Sub)
+                         Click(Form.btnReceiveFile)
+                         WaitFor(Function() File.Exists(back) AndAlso File.ReadAllText(back) = File.ReadAllText(table), 5000, "the raw block received")
+                         UI(Sub() Form.sweepwin.Hide()) ' the progress window's Done, as a user closes it
+                         ' polling runs again after the transfers
+                         Dim n = Polls()
+                         WaitFor(Function() Polls() > n, 3000, "polling after the transfers")
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AdReadMenu_ShowsTheOutputState()
+        WithDebugGui(Sub()
+                         Instrument.Send("OUTP:STAT ON")
+                         Click(Form.ADReadToolStripMenuItem)
+                         Assert.Contains("adread_response 1", Answer())
+                         Instrument.Send("OUTP:STAT OFF")
+                     End Sub)
+    End Sub
+
+End Class
+
+''' <summary>
+''' Enters the debug GUI once for its tests (re-adding the debug tab a second time leaves its
+''' controls hidden under Mono), and leaves it with F3 after them.
+''' </summary>
+Public Class DebugGui
+    Implements IDisposable
+
+    Private Shared Sub Private_(name As String)
+        UI(Sub() GetType(ElbeNo.ElbeNo).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Nothing))
+    End Sub
+
+    Public Sub New()
+        Connect()
+        Dim dir = CStr(UI(Function() GetType(ElbeNo.ElbeNo).GetField("my_application_path", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form)))
+        Dim data = ElbeNo.SerializationHelper.getSerialData(dir)
+        ElbeNo.SerializationHelper.writeToFile(data, "tool", "lastTab", "123")
+        ElbeNo.SerializationHelper.setSerialData(data, dir)
+        Private_("lookForDebugMode")
+        Private_("loadAndDisTabs")
+        Disconnect() ' connected again, the status polling includes the debug readouts
+        Connect()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reveal(Form.tbCW) ' off the debug tab first: removing the selected tab breaks Mono's TabControl
+        Key(Keys.F3) ' back to the standard GUI
+        Assert.False(UI(Function() Form.tabs.TabPages.Contains(Form.TabPageDebug)))
+    End Sub
+End Class
