@@ -351,7 +351,7 @@ Public Class ProgramRun
         Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ windowfocus --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False}
         psi.EnvironmentVariables("DISPLAY") = display
         Dim p = Process.Start(psi)
-        p.WaitForExit()
+        If Not p.WaitForExit(10000) Then p.Kill()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
