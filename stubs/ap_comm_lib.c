@@ -76,6 +76,13 @@ static char *in_str(const uint8_t *p) {
     return s;
 }
 
+/* Opens a file path as the Windows library did: the program builds some paths with '\\'. */
+static FILE *open_path(char *path, const char *mode) {
+    for (char *c = path; *c; c++)
+        if (*c == '\\') *c = '/';
+    return fopen(path, mode);
+}
+
 static int port_setting(void) {
     const char *p = getenv("AP_COMM_PORT");
     return p && atoi(p) > 0 ? atoi(p) : 5025;
@@ -291,7 +298,7 @@ static int send_file_block(int link, const uint8_t *cmd, const uint8_t *path) {
     link_t *l = get_link(link);
     if (!l) return V_LOST;
     char *p = in_str(path), *c = cmd ? in_str(cmd) : NULL;
-    FILE *f = fopen(p, "rb");
+    FILE *f = open_path(p, "rb");
     int r = V_SYS;
     if (f) {
         fseek(f, 0, SEEK_END);
@@ -361,7 +368,7 @@ int ap_comm_readBlockFile(int link, const uint8_t *cmd, const uint8_t *path) {
     if (!l) return V_LOST;
     int r = write_cmd(l, cmd);
     char *p = in_str(path);
-    FILE *f = r == V_OK ? fopen(p, "wb") : NULL;
+    FILE *f = r == V_OK ? open_path(p, "wb") : NULL;
     if (r == V_OK) r = f ? recv_block(l, f, NULL, 0, NULL) : V_SYS;
     if (f) fclose(f);
     trace("readBlockFile %d %s -> %d", link, p, r);

@@ -30,5 +30,41 @@ Public Class FirmwareTests
         End Using
         File.Delete(other)
         File.Delete(pkg)
+        ' the program shows its "updating firmware" window for a minute after the update
+        WaitFor(Function() Not Dialogs().OfType(Of ElbeNo.FWBusyWin)().Any(), 90000, "the end of the update wait")
+    End Sub
+
+    <Fact>
+    Public Sub OnlineOffers_GuiUpdateDownloadsTheInstaller_FirmwareAfterConnectIsSent()
+        Dim files = Path.GetFullPath(Path.Combine(StandIn.BinDir, "..", "..", "..", "..", "stubs", "UpdateServer", "files"))
+        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(files, "..", "bin", "Debug", "UpdateServer.exe") & """ --port 8189") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            server.StandardOutput.ReadLine()
+            Using run As New ProgramRun()
+                run.Start("127.0.0.3", "http://127.0.0.1:8189")
+                ' J13: F9 offers the newer GUI; Yes downloads the installer (which cannot run here)
+                run.Keys("^Fabrikam$", "F9")
+                run.Keys("^Auto Update$", "Return")
+                Dim installer = Path.Combine(run.DataDir, "SignalGeneratorGui", "guiinstaller.msi")
+                WaitFor(Function() File.Exists(installer) AndAlso File.ReadAllBytes(installer).SequenceEqual(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi"))), 10000, "the downloaded installer")
+            End Using
+            Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
+                ElbeNo.SerializationHelper.storData(run.SettingsDir) ' auto-connect at start
+                Dim data = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
+                ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
+                ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000011-0001")
+                ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
+                run.Start("127.0.0.3", "http://127.0.0.1:8189")
+                ' J23: after the connect the newer firmware is offered; Yes downloads and sends it
+                run.Keys("^Firmware Update$", "Return")
+                WaitFor(Function() dev.Count("DIAG:FW:UPD") = 1, 30000, "the online firmware sent")
+                Using md5 = Security.Cryptography.MD5.Create()
+                    Dim pkg = File.ReadAllBytes(Path.Combine(files, "downloads", "APSIN6010.tar"))
+                    Assert.Equal(pkg.Length & "," & BitConverter.ToString(md5.ComputeHash(pkg)).Replace("-", ""), dev.Query("SIM:BLOB? DIAG:FW:DATA"))
+                End Using
+            End Using
+        Finally
+            server.Kill()
+        End Try
     End Sub
 End Class

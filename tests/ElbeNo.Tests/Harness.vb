@@ -326,12 +326,14 @@ Public Class ProgramRun
         End Get
     End Property
 
+    Private Shared runs As Integer
     Private xserver As Process
     Private display As String
 
     ''' <summary>Starts the program on an X display of its own, so that keys sent to it reach no other window.</summary>
-    Public Sub Start(findHosts As String)
-        Dim n = 200 + Process.GetCurrentProcess().Id Mod 100
+    Public Sub Start(findHosts As String, Optional proxy As String = "")
+        runs += 1
+        Dim n = 200 + (Process.GetCurrentProcess().Id Mod 50) * 10 + runs
         display = ":" & n
         xserver = Process.Start(New ProcessStartInfo("Xvfb", display & " -screen 0 1280x1024x24 -nolisten tcp") With {.UseShellExecute = False, .RedirectStandardError = True})
         WaitFor(Function() File.Exists("/tmp/.X11-unix/X" & n), 10000, "the X display")
@@ -341,6 +343,8 @@ Public Class ProgramRun
         psi.EnvironmentVariables("XDG_DATA_HOME") = DataDir
         psi.EnvironmentVariables("AP_COMM_FIND_HOSTS") = findHosts
         psi.EnvironmentVariables("AP_COMM_PORT") = StandIn.Port.ToString()
+        psi.EnvironmentVariables("http_proxy") = proxy
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
         Proc = Process.Start(psi)
         Proc.BeginOutputReadLine()
         Proc.BeginErrorReadLine()
@@ -349,6 +353,14 @@ Public Class ProgramRun
     ''' <summary>Sends keys to the program's window with xdotool, as a user types them.</summary>
     Public Sub Keys(title As String, ParamArray keys As String())
         Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ windowfocus --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False}
+        psi.EnvironmentVariables("DISPLAY") = display
+        Dim p = Process.Start(psi)
+        If Not p.WaitForExit(10000) Then p.Kill()
+    End Sub
+
+    ''' <summary>Clicks at a point of the program's window, as a user does.</summary>
+    Public Sub ClickAt(title As String, x As Integer, y As Integer)
+        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ mousemove --window %1 " & x & " " & y & " click 1") With {.UseShellExecute = False}
         psi.EnvironmentVariables("DISPLAY") = display
         Dim p = Process.Start(psi)
         If Not p.WaitForExit(10000) Then p.Kill()
