@@ -10,6 +10,6 @@ runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 export MONO_IOMAP=all XDG_DATA_HOME="$(mktemp -d)"
 log="$XDG_DATA_HOME/test.log"
 xvfb-run -a -s "-screen 0 1400x1000x24" mono --debug "$runner" tests/ElbeNo.Tests/bin/Debug/ElbeNo.Tests.dll -noshadow -noappdomain -parallel none "$@" 2>&1 | tee "$log" || true
-read -r total errors failed < <(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*" "$log" | tail -1 | tr -dc '0-9 ')
+read -r total errors failed <<<"$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*" "$log" | tail -1 | tr -dc '0-9 ')"
 echo "$((${total:-0} - ${errors:-0} - ${failed:-0})) passed, $((${errors:-0} + ${failed:-0})) failed"
 [ "${total:-0}" -gt 0 ] && [ "$((errors + failed))" -eq 0 ]
