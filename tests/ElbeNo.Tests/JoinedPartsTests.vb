@@ -58,7 +58,14 @@ Public Class JoinedPartsTests
             Reveal(Form.tbreference)
             Assert.Equal(4, UI(Function() Form.tabs.SelectedIndex))
             WaitFor(Function() UI(Function() Form.rbRefOutp10.Checked), 3000, "the reference output read on entry")
-            If second IsNot Nothing Then WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
+            If second IsNot Nothing Then
+                WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
+                Check(Form.rbRefInt2) ' J46: channel 2's own reference source
+                Check(Form.rbRefExt2)
+                WaitFor(Function() second.Query("SOUR2:ROSC:SOUR?") = "EXT", 3000, "SOUR2:ROSC:SOUR EXT")
+                Assert.Equal("INT", second.Query("ROSC:SOUR?"))
+                Check(Form.rbRefInt2)
+            End If
             Disconnect()
         Finally
             Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")

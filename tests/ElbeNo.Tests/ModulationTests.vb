@@ -111,4 +111,52 @@ Public Class ModulationTests
         Check(Form.rbRefInt)
         WaitFor(Function() Instrument.Query("ROSC:SOUR?") = "INT", 3000, "ROSC:SOUR INT")
     End Sub
+
+    <Fact>
+    Public Sub Pm_OnAndOff_FmIsBlockedMeanwhile()
+        Connect()
+        Check(Form.rbPmExt, False)
+        Click(Form.btnPmStat)
+        WaitFor(Function() Instrument.Query("PM:STAT?") = "1", 3000, "PM on")
+        Assert.False(UI(Function() Form.btnFmStat.Enabled)) ' the conflict rules
+        Click(Form.btnPmStat)
+        WaitFor(Function() Instrument.Query("PM:STAT?") = "0", 3000, "PM off")
+        Assert.True(UI(Function() Form.btnFmStat.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub Chirp_StartsAndStops_ASingleChirpEndsByItself()
+        Connect()
+        UI(Sub()
+               Form.rbTrigContOn.Checked = True
+               Form.rbTrigSourImm.Checked = True
+               Form.FrSwInf.Checked = False
+           End Sub)
+        Click(Form.btnChirpStart)
+        WaitFor(Function() Instrument.Query("FREQ:MODE?") = "CHIR", 3000, "the chirp")
+        WaitFor(Function() Instrument.Query("FREQ:MODE?") = "FIX", 8000, "the single chirp's end")
+        Click(Form.btnChirpStart) ' the chirp flag stays set after the end: this press clears it
+        Check(Form.rbTrigContOff)
+        Click(Form.btnChirpStart)
+        WaitFor(Function() Instrument.Query("FREQ:MODE?") = "CHIR", 3000, "the chirp in single trigger mode")
+        Click(Form.btnChirpStart)
+        WaitFor(Function() Instrument.Query("FREQ:MODE?") = "FIX", 3000, "the stopped chirp")
+        Check(Form.rbTrigContOn)
+    End Sub
+
+    <Fact>
+    Public Sub VorAndIls_StartAndStopATestMode()
+        Connect()
+        Check(Form.rbVorNorth)
+        Click(Form.btnVORstart)
+        WaitFor(Function() Instrument.Query("VOR?") = "1" AndAlso Instrument.Query("VOR:TEST?") = "NORTH", 3000, "VOR north")
+        Click(Form.btnVORstart)
+        WaitFor(Function() Instrument.Query("VOR?") = "0", 3000, "VOR off")
+        Check(Form.rbIlsLoc)
+        Check(Form.rbLocCenterline)
+        Click(Form.ILSstart)
+        WaitFor(Function() Instrument.Query("ILS:LOC?") = "1" AndAlso Instrument.Query("ILS:LOC:TEST?") = "DDM0", 3000, "ILS localizer centre line")
+        Click(Form.ILSstart)
+        WaitFor(Function() Instrument.Query("ILS:LOC?") = "0", 3000, "ILS off")
+    End Sub
 End Class
