@@ -1,0 +1,49 @@
+''' <summary>The job queue the jobs rest on (APSINcomm), driven through the program's own apsin_puts while the instrument is held up.</summary>
+<Collection("GUI")>
+Public Class JobQueueTests
+
+    <Fact>
+    Public Sub WaitingWritesWithTheSameReplaceId_OnlyTheLastIsSent_OthersAllAre()
+        Connect()
+        Dim before = Instrument.Count("POW -1")
+        Instrument.Freeze(True)
+        Try
+            UI(Sub()
+                   Form.apc.AJob(New ElbeNo.APQUERY("*OPC?", Sub(r, s)
+                                                              End Sub)) ' held up: the queue waits behind it
+                   Form.apsin_puts("POW -1", ElbeNo.ReplaceID.POW)
+                   Form.apsin_puts("POW -2", ElbeNo.ReplaceID.POW)
+                   Form.apsin_puts("PHAS:ADJ 11 DEG")
+                   Form.apsin_puts("PHAS:ADJ 12 DEG")
+               End Sub)
+        Finally
+            Instrument.Freeze(False)
+        End Try
+        WaitFor(Function() Instrument.Count("POW -2") = 1, 5000, "the replacing write")
+        WaitFor(Function() Instrument.Count("PHAS:ADJ 12 DEG") = 1, 5000, "the plain writes")
+        Assert.Equal(before, Instrument.Count("POW -1"))
+        Assert.Equal(1, Instrument.Count("PHAS:ADJ 11 DEG"))
+    End Sub
+
+    <Fact>
+    Public Sub AFullQueue_RefusesTheJobWithAMessage_TheRefusedWriteThenClosesTheLink()
+        Connect()
+        Instrument.Freeze(True)
+        Try
+            Later(Sub()
+                      Form.apc.AJob(New ElbeNo.APQUERY("*OPC?", Sub(r, s)
+                                                                 End Sub))
+                      For i = 1 To 101
+                          Form.apsin_puts("PHAS:ADJ " & i & " DEG")
+                      Next
+                  End Sub)
+            Assert.Contains("Send buffer overflow", Answer())
+        Finally
+            Instrument.Freeze(False)
+        End Try
+        ' a refused write reports a lost connection to apsin_puts' callback, which closes the link
+        Assert.Contains("Communication error", Answer())
+        WaitFor(Function() Not UI(Function() Form.apc.connected()), 10000, "the closed link")
+        Assert.Equal(0, Instrument.Count("PHAS:ADJ 101 DEG"))
+    End Sub
+End Class
