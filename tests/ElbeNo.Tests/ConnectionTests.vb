@@ -121,12 +121,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub AutoConnect_AtStartConnectsTheLastInstrument()
         Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
-            ' the program's own settings file, as Info > Autoconnect and a connection leave it
-            ElbeNo.SerializationHelper.storData(run.SettingsDir)
-            Dim data = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
-            ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
-            ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000011-0001")
-            ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
+            run.AutoConnectTo("111-005000011-0001")
             run.Start("127.0.0.3")
             WaitFor(Function() dev.Count("SYST:COMM:SOCK:ECHO OFF") = 1, 30000, "the automatic connection")
         End Using

@@ -7,11 +7,7 @@ Public Class ExitTests
     <Fact>
     Public Sub Escape_AsksThenSavesSettingsClosesTheLinkAndEnds()
         Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
-            ElbeNo.SerializationHelper.storData(run.SettingsDir)
-            Dim data = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
-            ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
-            ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000011-0001")
-            ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
+            run.AutoConnectTo("111-005000011-0001")
             run.Start("127.0.0.3")
             WaitFor(Function() dev.Count("SYST:COMM:SOCK:ECHO OFF") = 1, 30000, "the automatic connection")
             WaitFor(Function() dev.Count("OUTP:STAT?") > 5, 30000, "the status polling")
@@ -22,7 +18,7 @@ Public Class ExitTests
             Next
             Assert.True(run.Proc.HasExited, "the program ended")
             ' saved on the way out: the settings the form writes, e.g. the frequency sweep keys
-            Dim saved = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
+            Dim saved = ElbeNo.SerializationHelper.getSerialData(run.DataDir)
             Assert.True(saved.fsweep.ContainsKey("del"))
             Assert.Equal("True", saved.tool("autocon"))
         End Using

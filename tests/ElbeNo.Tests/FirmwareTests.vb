@@ -49,11 +49,7 @@ Public Class FirmwareTests
                 WaitFor(Function() File.Exists(installer) AndAlso File.ReadAllBytes(installer).SequenceEqual(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi"))), 10000, "the downloaded installer")
             End Using
             Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
-                ElbeNo.SerializationHelper.storData(run.SettingsDir) ' auto-connect at start
-                Dim data = ElbeNo.SerializationHelper.getSerialData(run.SettingsDir)
-                ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
-                ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", "111-005000011-0001")
-                ElbeNo.SerializationHelper.setSerialData(data, run.SettingsDir)
+                run.AutoConnectTo("111-005000011-0001")
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
                 ' J23: after the connect the newer firmware is offered; Yes downloads and sends it
                 run.Keys("^Firmware Update$", "Return")

@@ -320,11 +320,14 @@ Public Class ProgramRun
         Directory.CreateDirectory(DataDir)
     End Sub
 
-    Public ReadOnly Property SettingsDir As String
-        Get
-            Return DataDir
-        End Get
-    End Property
+    ''' <summary>The program's own settings file with Info > Autoconnect on and serial as the last connection, as a run leaves it.</summary>
+    Public Sub AutoConnectTo(serial As String)
+        ElbeNo.SerializationHelper.storData(DataDir)
+        Dim data = ElbeNo.SerializationHelper.getSerialData(DataDir)
+        ElbeNo.SerializationHelper.writeToFile(data, "tool", "autocon", "True")
+        ElbeNo.SerializationHelper.writeToFile(data, "connections", "last", serial)
+        ElbeNo.SerializationHelper.setSerialData(data, DataDir)
+    End Sub
 
     Private Shared runs As Integer
     Private xserver As Process
