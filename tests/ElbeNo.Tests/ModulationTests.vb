@@ -24,14 +24,42 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
+    Public Sub Pulse_PolarityInverts_PeriodJumpIsRereadWhenAccepted_FallsBackWhenRefused()
+        Connect()
+        Check(Form.rbPSelectNorm)
+        Check(Form.cbPulmPolExt, True)
+        WaitFor(Function() Instrument.Query("PULM:POL?") = "INV", 3000, "PULM:POL INV")
+        Check(Form.cbPulmPolExt, False)
+        WaitFor(Function() Instrument.Query("PULM:POL?") = "NORM", 3000, "PULM:POL NORM")
+        Dim u = If(UI(Function() Form.pulmPerSwitch.Text) = "ms", " MS", " US")
+        Dim reread = Instrument.Count("PULM:INT:PER?")
+        UI(Sub() Form.appwPulmIntPer.SetVal(20, False))
+        WaitFor(Function() Instrument.Count("PULM:INT:PER:JUMP 20" & u) = 1, 3000, "the period JUMP")
+        WaitFor(Function() Instrument.Count("PULM:INT:PER?") > reread, 3000, "the period re-read")
+        Settle()
+        Dim plain = Instrument.Count("PULM:INT:PER 30")
+        Instrument.Send("SIM:ERR -222,""Data out of range""")
+        UI(Sub() Form.appwPulmIntPer.SetVal(30, False))
+        WaitFor(Function() Instrument.Count("PULM:INT:PER 30" & u) = plain + 1, 3000, "the plain period after a refused JUMP")
+    End Sub
+
+    <Fact>
     Public Sub Am_OnSendsSourceRateDepthAsPercentAndReadsBackAFraction_StatusBitsWarn()
         Connect()
         Check(Form.rbAmSourInt)
-        UI(Sub() Form.apAmDept.SetVal(40, True))
+        Check(Form.rbAmIntShapSqu)
+        WaitFor(Function() Instrument.Query("AM:INT:SHAP?") = "SQU", 3000, "AM:INT:SHAP SQU")
+        Check(Form.rbAmIntShapSine)
+        UI(Sub()
+               Form.apAmIntFreq.SetVal(1200, True)
+               Form.apAmDept.SetVal(40, True)
+           End Sub)
         Click(Form.btnAMStat)
         WaitFor(Function() Instrument.Query("AM:STAT?") = "1", 3000, "AM on")
         Assert.Equal("0.4", Instrument.Query("AM:DEPT?"))
         Assert.Equal("INT", Instrument.Query("AM:SOUR?"))
+        Assert.Equal("SINE", Instrument.Query("AM:INT:SHAP?"))
+        Assert.Equal("1200", Instrument.Query("AM:INT:FREQ?"))
         Instrument.Send("STAT:QUES:MOD:COND 16")
         Instrument.Send("STAT:QUES:COND 128")
         WaitFor(Function() UI(Function() Form.lblQuesModAm.Text).Contains("decrease output"), 3000, "the AM depth warning")
@@ -42,16 +70,56 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub Fm_OnAndOff_WithExternalDcSource()
+    Public Sub Fm_ShapesCoupling_DcRereadHalvesAValueOverTheMaximum_OnAndOff()
         Connect()
+        Check(Form.rbFmpmSourInt)
+        For Each shape In {(Form.rbFmTriangleShape, "TRI"), (Form.rbFmRampUpShape, "RU"), (Form.rbFmRampDownShape, "RD"), (Form.rbFmFsShape, "SQU"), (Form.rbFmSineShape, "SINE")}
+            Check(shape.Item1)
+            WaitFor(Function() Instrument.Query("FM:INT:SHAP?") = shape.Item2, 3000, "FM:INT:SHAP " & shape.Item2)
+        Next
+        UI(Sub()
+               Form.apFmPmFreq.SetVal(2000, False)
+               Form.apFmSensDev.SetVal(100000, False) ' internal: the deviation
+           End Sub)
+        WaitFor(Function() Instrument.Query("FM:INT:FREQ?") = "2000" AndAlso Instrument.Query("FM:DEV?") = "100000", 3000, "FM rate and deviation")
         Check(Form.rbFmpmSourExt)
+        Check(Form.rbFmCoupAc)
+        WaitFor(Function() Instrument.Query("FM:COUP?") = "AC", 3000, "FM:COUP AC")
+        Instrument.Send("FM:SENS 3e8") ' three times the maximum of 1e8: halved twice
         Check(Form.rbFmCoupDc)
+        WaitFor(Function() UI(Function() Form.apFmSensDev.GetVal()) = 75000000.0, 5000, "the halved sensitivity")
+        Assert.Equal(75000000.0, Double.Parse(Instrument.Query("FM:SENS?"), Globalization.CultureInfo.InvariantCulture))
+        Assert.Equal("DC", Instrument.Query("FM:COUP?"))
+        UI(Sub() Form.apFmSensDev.SetVal(50000000.0, False)) ' DC steps by factors of two: down to half of 7.5e7
+        WaitFor(Function() UI(Function() Form.apFmSensDev.GetVal()) = 37500000.0, 5000, "the stepped sensitivity")
         Click(Form.btnFmStat)
         WaitFor(Function() Instrument.Query("FM:STAT?") = "1", 3000, "FM on")
         Assert.Equal("EXT", Instrument.Query("FM:SOUR?"))
         Click(Form.btnFmStat)
         WaitFor(Function() Instrument.Query("FM:STAT?") = "0", 3000, "FM off")
         Check(Form.rbFmpmSourInt)
+    End Sub
+
+    <Fact>
+    Public Sub FmSensitivityAndPmDeviationLimits_FollowTheCarrierBandAndCoupling()
+        Connect()
+        Dim limit = Function(name As String, hz As Double) UI(Function()
+                                                                  Form.Apfreq1.SetVal(hz, True)
+                                                                  Return CDbl(GetType(ElbeNo.ElbeNo).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, Nothing))
+                                                              End Function)
+        Try
+            Check(Form.rbFmCoupAc)
+            Assert.Equal(50000000.0, limit("fmSensRange", 3000000000.0))
+            Assert.Equal(100000000.0, limit("fmSensRange", 5000000000.0)) ' a band's upper bound takes the next band
+            Check(Form.rbFmCoupDc)
+            Assert.Equal(25000000.0, limit("fmSensRange", 3000000000.0))
+            Assert.Equal(12500000.0, limit("fmSensRange", 2000000000.0))
+            Assert.Equal(500.0, limit("pmDevRange", 1000000000.0)) ' below 1.25 GHz: from the carrier
+            Assert.Equal(75.0, limit("pmDevRange", 3000000000.0))
+            Assert.Equal(150.0, limit("pmDevRange", 5000000000.0))
+        Finally
+            UI(Sub() Form.Apfreq1.SetVal(1000000000.0, True))
+        End Try
     End Sub
 
     <Fact>
@@ -113,9 +181,13 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub Pm_OnAndOff_FmIsBlockedMeanwhile()
+    Public Sub Pm_ShapesOnAndOff_FmIsBlockedMeanwhile()
         Connect()
         Check(Form.rbPmExt, False)
+        For Each shape In {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")}
+            Check(shape.Item1)
+            WaitFor(Function() Instrument.Query("PM:INT:SHAP?") = shape.Item2, 3000, "PM:INT:SHAP " & shape.Item2)
+        Next
         Click(Form.btnPmStat)
         WaitFor(Function() Instrument.Query("PM:STAT?") = "1", 3000, "PM on")
         Assert.False(UI(Function() Form.btnFmStat.Enabled)) ' the conflict rules
@@ -142,6 +214,39 @@ Public Class ModulationTests
         Click(Form.btnChirpStart)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "FIX", 3000, "the stopped chirp")
         Check(Form.rbTrigContOn)
+    End Sub
+
+    <Fact>
+    Public Sub Chirp_CentreSpanTimeCountAndDirection_AreSentAndReadBack()
+        Connect()
+        Dim hz = Function(q As String) Double.Parse(Instrument.Query(q), Globalization.CultureInfo.InvariantCulture)
+        UI(Sub()
+               Form.ChirpFreqSpan.SetVal(200, True)
+               Form.ChirpCenterFreq.SetVal(1000, False)
+           End Sub)
+        WaitFor(Function() hz("FREQ:STAR?") = 900000000.0 AndAlso hz("FREQ:STOP?") = 1100000000.0, 3000, "start and stop from the centre")
+        UI(Sub() Form.ChirpFreqSpan.SetVal(100, False))
+        WaitFor(Function() hz("FREQ:STAR?") = 950000000.0 AndAlso hz("FREQ:STOP?") = 1050000000.0, 3000, "start and stop from the span")
+        WaitFor(Function() Instrument.Count("FREQ:SPAN?") > 0 AndAlso UI(Function() Form.ChirpCenterFreq.GetVal()) = 1000, 3000, "the read-back centre")
+        Dim ms = UI(Function() Form.chirTimeUnitSwitch.Text) = "ms"
+        UI(Sub() Form.ChirpSweTime.SetVal(25, False))
+        WaitFor(Function() hz("CHIR:TIME?") = If(ms, 0.025, 0.000025), 3000, "CHIR:TIME")
+        Click(Form.chirTimeUnitSwitch) ' the number stays, the unit flips
+        WaitFor(Function() hz("CHIR:TIME?") = If(ms, 0.000025, 0.025), 3000, "CHIR:TIME in the other unit")
+        WaitFor(Function() UI(Function() Form.chirTimeUnitSwitch.Text = "ms") <> ms AndAlso UI(Function() Form.ChirpSweTime.GetVal()) = 25, 3000, "the read-back time")
+        Check(Form.chirpCountInf, True)
+        WaitFor(Function() Instrument.Query("CHIR:COUN?") = "INF", 3000, "CHIR:COUN INF")
+        Assert.False(UI(Function() Form.chirpCount.Enabled))
+        Check(Form.chirpCountInf, False)
+        UI(Sub() Form.chirpCount.Value = 3)
+        WaitFor(Function() Instrument.Query("CHIR:COUN?") = "3", 3000, "CHIR:COUN 3")
+        Check(Form.chirpBiDir, True)
+        Check(Form.chirpDirDown)
+        WaitFor(Function() Instrument.Query("CHIR:DIR?") = "DU", 3000, "CHIR:DIR DU")
+        Check(Form.chirpBiDir, False)
+        WaitFor(Function() Instrument.Query("CHIR:DIR?") = "DOWN", 3000, "CHIR:DIR DOWN")
+        Check(Form.chirpDirUp)
+        WaitFor(Function() Instrument.Query("CHIR:DIR?") = "UP", 3000, "CHIR:DIR UP")
     End Sub
 
     <Fact>
