@@ -156,8 +156,19 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub LfOutput_SourceShapeAndOnOff()
+    Public Sub LfOutput_SourceShapeFrequencyAmplitudeAndOnOff()
         Connect()
+        Check(Form.rbLfoSourTrig)
+        WaitFor(Function() Instrument.Query("LFO:SOUR?") = "TRIG", 3000, "LFO:SOUR TRIG")
+        Assert.False(UI(Function() Form.gbLfoLfg.Enabled))
+        Check(Form.rbLfoSourLfg)
+        Check(Form.rbLfoShapSine)
+        UI(Sub()
+               Form.apLfoFreq.SetVal(5000, False)
+               Form.apLfoAmpl.SetVal(1.5, False)
+           End Sub)
+        WaitFor(Function() Instrument.Query("LFO:FREQ?") = "5000" AndAlso Instrument.Query("LFO:AMPL?") = "1.5", 3000, "LFO frequency and amplitude")
+        Assert.Equal("LFG", Instrument.Query("LFO:SOUR?"))
         Check(Form.rbLfoShapSqu)
         WaitFor(Function() Instrument.Query("LFO:SHAP?") = "SQU", 3000, "LFO:SHAP SQU")
         Assert.False(UI(Function() Form.apLfoAmpl.Enabled))
