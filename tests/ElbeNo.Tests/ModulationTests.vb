@@ -24,9 +24,17 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub Pulse_PolarityInverts_PeriodJumpIsRereadWhenAccepted_FallsBackWhenRefused()
+    Public Sub Pulse_ExternalSourceKeepsItOn_PolarityInverts_PeriodJumpIsRereadWhenAccepted_FallsBackWhenRefused()
         Connect()
         Check(Form.rbPSelectNorm)
+        Click(Form.btnmod)
+        Check(Form.rbPulmExt)
+        WaitFor(Function() Instrument.Query("PULM:SOUR?") = "EXT" AndAlso Instrument.Query("PULM:STAT?") = "1", 3000, "PULM:SOUR EXT, on again after the switch")
+        Assert.False(UI(Function() Form.PulmWidPanel.Enabled))
+        Check(Form.rbPulmInt)
+        WaitFor(Function() Instrument.Query("PULM:SOUR?") = "INT", 3000, "PULM:SOUR INT")
+        Click(Form.btnmod)
+        WaitFor(Function() Instrument.Query("PULM:STAT?") = "0", 3000, "PULM:STAT OFF")
         Check(Form.cbPulmPolExt, True)
         WaitFor(Function() Instrument.Query("PULM:POL?") = "INV", 3000, "PULM:POL INV")
         Check(Form.cbPulmPolExt, False)
