@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
 
@@ -32,6 +33,14 @@ Public Class DebugTests
                          UI(Sub() Form.tbCommand.Text = "POW -7")
                          Click(Form.btnSend)
                          WaitFor(Function() Instrument.Query("POW?") = "-7", 3000, "the sent line")
+                         Click(Form.btnPolldis) ' a read takes the next reply, so polling pauses first
+                         UI(Sub() Form.tbCommand.Text = "POW?")
+                         Click(Form.btnSend)
+                         Click(Form.btnRead)
+                         WaitFor(Function() UI(Function() Form.tbAnswer.Text) = "-7", 3000, "the read reply")
+                         Click(Form.btnRead) ' nothing left to read
+                         WaitFor(Function() UI(Function() Form.tbAnswer.Text) = "Read Failed", 8000, "the failed read")
+                         Click(Form.btnPolldis)
                      End Sub)
     End Sub
 
@@ -40,12 +49,19 @@ Public Class DebugTests
         WithDebugGui(Sub()
                          WaitFor(Function() UI(Function() Form.lblctmp.Text).Contains("41.5"), 5000, "the controller temperature")
                          WaitFor(Function() UI(Function() Form.lblADCVal.Text) = "2.5002 V", 5000, "the ADC value (8192 of 16383 at 5 V)")
-                         Click(Form.btnDisablePolling)
+                         Instrument.Send("DIAG:ATT 12")
+                         Instrument.Send("DIAG:BATT 7")
+                         WaitFor(Function() UI(Function() Form.lblBatteryVoltage.Text = "7.000 V" AndAlso Form.pbBattery.Value = 500000), 5000, "the battery at half its bar")
+                         Assert.Equal(Color.Transparent, UI(Function() Form.lblBatteryVoltage.BackColor))
+                         Instrument.Send("DIAG:BATT 4.5")
+                         WaitFor(Function() UI(Function() Form.lblBatteryVoltage.BackColor = Color.OrangeRed AndAlso Form.pbBattery.Value = 0), 5000, "a low battery marked")
+                         Assert.Equal("Step Attenuator Tax = 12", UI(Function() Form.lblTaxVal.Text))
+                         Click(Form.btnPolldis)
                          Settle(700)
                          Dim n = Polls()
                          Settle(1000)
                          Assert.Equal(n, Polls())
-                         Click(Form.btnDisablePolling)
+                         Click(Form.btnPolldis)
                          WaitFor(Function() Polls() > n, 3000, "polling again")
                      End Sub)
     End Sub
@@ -115,12 +131,43 @@ Public Class DebugTests
     End Sub
 
     <Fact>
-    Public Sub AdReadMenu_ShowsTheOutputState()
+    Public Sub TableUploadsAndDownload_BelowFirmware0_4_33_AskForAnUpdate_PollingResumes()
+        WithDebugGui(Sub()
+                         Using old As New StandIn("127.0.0.2", "111-005000011-0002", "--fw 0.4.20")
+                             Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
+                             Try
+                                 Disconnect()
+                                 Click(Form.toolfind)
+                                 Connect("127.0.0.2")
+                                 For Each b In {Form.btnCalUpload, Form.btnSynthlutUpload, Form.btnCalDownload}
+                                     Click(b)
+                                     Assert.Contains("Please update firmware first!", Answer())
+                                     Dim n = old.Count("OUTP:STAT?")
+                                     WaitFor(Function() old.Count("OUTP:STAT?") > n, 3000, "polling after the refusal")
+                                 Next
+                                 Disconnect()
+                             Finally
+                                 Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
+                             End Try
+                         End Using
+                         Click(Form.toolfind)
+                         Connect()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AdReadAndDdsWriteMenus_DoWhatTheirCodeSays()
         WithDebugGui(Sub()
                          Instrument.Send("OUTP:STAT ON")
                          Click(Form.ADReadToolStripMenuItem)
                          Assert.Contains("adread_response 1", Answer())
                          Instrument.Send("OUTP:STAT OFF")
+                         Click(Form.DDSWriteToolStripMenuItem)
+                         Dim dds = Window(Of ElbeNo.dds)()
+                         Click(dds.Button1)
+                         Assert.Contains("Not implemented", Answer())
+                         Click(dds.Button2)
+                         WaitFor(Function() Not UI(Function() dds.Visible), 3000, "the closed DDS dialog")
                      End Sub)
     End Sub
 

@@ -26,6 +26,27 @@ Public Class JobQueueTests
     End Sub
 
     <Fact>
+    Public Sub ClosingWhileJobsWait_EachWaitingJobHearsTheLostConnection_ThenItConnectsAgain()
+        Connect()
+        Dim results As New Concurrent.ConcurrentQueue(Of ElbeNo.ViStatus)
+        Instrument.Freeze(True)
+        Try
+            UI(Sub()
+                   For i = 1 To 3
+                       Form.apc.AJob(New ElbeNo.APQUERY("*OPC?", Sub(r, s) results.Enqueue(r)))
+                   Next
+               End Sub)
+            Click(Form.btnConnect) ' Disconnect, while the first job waits for its reply
+            WaitFor(Function() results.Count = 3, 15000, "every job's callback")
+            Assert.All(results, Sub(r) Assert.Equal(ElbeNo.ViStatus.VI_ERROR_CONN_LOST, r))
+            Assert.False(UI(Function() Form.apc.connected()))
+        Finally
+            Instrument.Freeze(False)
+        End Try
+        Connect()
+    End Sub
+
+    <Fact>
     Public Sub AFullQueue_RefusesTheJobWithAMessage_TheRefusedWriteThenClosesTheLink()
         Connect()
         Instrument.Freeze(True)
