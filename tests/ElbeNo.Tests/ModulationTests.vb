@@ -103,6 +103,7 @@ Public Class ModulationTests
         Click(Form.btnFmStat)
         WaitFor(Function() Instrument.Query("FM:STAT?") = "1", 3000, "FM on")
         Assert.Equal("EXT", Instrument.Query("FM:SOUR?"))
+        Assert.False(UI(Function() Form.btnPmStat.Enabled)) ' the conflict rules
         Click(Form.btnFmStat)
         WaitFor(Function() Instrument.Query("FM:STAT?") = "0", 3000, "FM off")
         Check(Form.rbFmpmSourInt)
@@ -200,13 +201,18 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub Pm_ShapesOnAndOff_FmIsBlockedMeanwhile()
+    Public Sub Pm_ShapesRateDeviationOnAndOff_FmIsBlockedMeanwhile()
         Connect()
         Check(Form.rbPmExt, False)
         For Each shape In {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")}
             Check(shape.Item1)
             WaitFor(Function() Instrument.Query("PM:INT:SHAP?") = shape.Item2, 3000, "PM:INT:SHAP " & shape.Item2)
         Next
+        UI(Sub()
+               Form.pmFreq.SetVal(3000, False)
+               Form.apPmSensDev.SetVal(5, False) ' internal: the deviation
+           End Sub)
+        WaitFor(Function() Instrument.Query("PM:INT:FREQ?") = "3000" AndAlso Instrument.Query("PM:DEV?") = "5", 3000, "PM rate and deviation")
         Click(Form.btnPmStat)
         WaitFor(Function() Instrument.Query("PM:STAT?") = "1", 3000, "PM on")
         Assert.False(UI(Function() Form.btnFmStat.Enabled)) ' the conflict rules
