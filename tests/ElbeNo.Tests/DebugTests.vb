@@ -98,7 +98,7 @@ Public Class DebugTests
     End Sub
 
     <Fact>
-    Public Sub CalibrationTable_UploadsAsABlock_DownloadsIntoAFile_RawBlocksToo()
+    Public Sub CalibrationTableAndSynthesizerLut_UploadAsBlocks_TableDownloadsIntoAFile_RawBlocksToo()
         WithDebugGui(Sub()
                          Dim table = Path.GetTempFileName()
                          File.WriteAllText(table, "0;1;2" & vbLf & "3;4;5" & vbLf)
@@ -106,6 +106,11 @@ Public Class DebugTests
                          ChooseFile(table)
                          WaitFor(Function() Instrument.Query("SIM:BLOB? diag:cal:write").StartsWith("12,"), 5000, "the stored table")
                          Assert.True(Instrument.Count("syst:err:all?") > 0)
+                         Dim lut = Path.GetTempFileName()
+                         File.WriteAllText(lut, "9;9" & vbLf)
+                         Click(Form.btnSynthlutUpload)
+                         ChooseFile(lut)
+                         WaitFor(Function() Instrument.Query("SIM:BLOB? diag:lut:write").StartsWith("4,"), 5000, "the stored synthesizer LUT")
                          Dim back = Path.Combine(Path.GetTempPath(), "elbeno-cal-" & Guid.NewGuid().ToString("N") & ".csv")
                          Click(Form.btnCalDownload)
                          ChooseFile(back)
