@@ -64,6 +64,12 @@ Public Class JoinedPartsTests
                 Check(Form.rbRefExt2)
                 WaitFor(Function() second.Query("SOUR2:ROSC:SOUR?") = "EXT", 3000, "SOUR2:ROSC:SOUR EXT")
                 Assert.Equal("INT", second.Query("ROSC:SOUR?"))
+                UI(Sub() Form.apfref2.SetVal(20, False))
+                WaitFor(Function() second.Query("SOUR2:ROSC:EXT:FREQ?") = "20000000", 3000, "channel 2's external frequency")
+                Check(Form.rbRefOutp1002)
+                WaitFor(Function() second.Query("SOUR2:ROSC:OUTP:FREQ?") = "100000000", 3000, "channel 2's 100 MHz output")
+                Check(Form.rbRefOutpDis2)
+                WaitFor(Function() second.Query("SOUR2:ROSC:OUTP?") = "0", 3000, "channel 2's output off")
                 Check(Form.rbRefInt2)
             End If
             Disconnect()
