@@ -78,7 +78,7 @@ Public Class DebugTests
     End Sub
 
     <Fact>
-    Public Sub SerialNumberAlcAndExternalAttenuator_AreSent()
+    Public Sub SerialNumberAlcAndExternalAttenuatorStagesAndLines_AreSent()
         WithDebugGui(Sub()
                          UI(Sub()
                                 Form.tbSerialNo_a.Text = "111"
@@ -93,7 +93,17 @@ Public Class DebugTests
                          WaitFor(Function() Instrument.Query("POW:ALC?") = "1", 3000, "POW:ALC ON")
                          Check(Form.cbEattLineA, True)
                          Click(Form.Button2)
-                         WaitFor(Function() Instrument.Count("DIAG:EATT:LINE") > 0, 3000, "DIAG:EATT:LINE")
+                         WaitFor(Function() Instrument.Count("DIAG:EATT:LINE 1") > 0, 3000, "DIAG:EATT:LINE")
+                         Check(Form.cbEattB, True)
+                         Check(Form.cbEattD, True)
+                         Click(Form.btnEattApply)
+                         WaitFor(Function() Instrument.Count("tae=10/") = 1, 3000, "the stages B and D")
+                         Check(Form.cbEattImm, True) ' each stage is then sent at once
+                         Check(Form.cbEattA, True)
+                         WaitFor(Function() Instrument.Count("tae=11/") = 1, 3000, "stage A at once")
+                         For Each c In {Form.cbEattImm, Form.cbEattA, Form.cbEattB, Form.cbEattD, Form.cbEattLineA}
+                             Check(c, False)
+                         Next
                      End Sub)
     End Sub
 
