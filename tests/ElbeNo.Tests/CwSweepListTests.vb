@@ -203,35 +203,25 @@ Public Class CwSweepListTests
 
     <Fact>
     Public Sub DualChannel_FrequenciesPhasesLocksAndSync()
-        Gui.Start()
-        Using dual As New StandIn("127.0.0.2", "111-005000004-0001")
-            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
-            Try
-                                Disconnect()
-                Click(Form.toolfind)
-                Connect("127.0.0.2")
-                Assert.True(UI(Function() Form.tabs.TabPages.Contains(Form.tbCW2)))
-                UI(Sub() Form.apfreq1b.SetVal(2000000000.0, False))
-                WaitFor(Function() dual.Query("FREQ?") = "2000000000", 3000, "channel 1")
-                UI(Sub() Form.apfreq2.SetVal(1900000000.0, False))
-                WaitFor(Function() dual.Query("SOUR2:FREQ?") = "1900000000", 3000, "channel 2")
-                UI(Sub() Form.Apphase2.SetVal(45, False))
-                WaitFor(Function() dual.Query("SOUR2:PHAS:ADJ?") = "45", 3000, "channel 2 phase")
-                Check(Form.cbFreqLock, True) ' offset 100 MHz
-                UI(Sub() Form.apfreq1b.SetVal(2500000000.0, False))
-                WaitFor(Function() dual.Query("SOUR2:FREQ?") = "2400000000", 3000, "channel 2 following at its offset")
-                Dim min2 = UI(Function() Form.apfreq2.MinVal)
-                UI(Sub() Form.apfreq1b.SetVal(min2 + 1000, False)) ' channel 2 would fall below its range
-                Settle()
-                Assert.Equal(2500000000.0, UI(Function() Form.apfreq1b.GetVal()))
-                Assert.Equal("2500000000", dual.Query("FREQ?"))
-                Check(Form.cbFreqLock, False)
-                Click(Form.btnFreqSync)
-                WaitFor(Function() dual.Query("SOUR2:FREQ?") = "2500000000", 3000, "channel 2 synced")
-                Disconnect()
-            Finally
-                Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
-            End Try
-        End Using
+        ConnectedToSecond("111-005000004-0001", Sub(dual)
+                                                    Assert.True(UI(Function() Form.tabs.TabPages.Contains(Form.tbCW2)))
+                                                    UI(Sub() Form.apfreq1b.SetVal(2000000000.0, False))
+                                                    WaitFor(Function() dual.Query("FREQ?") = "2000000000", 3000, "channel 1")
+                                                    UI(Sub() Form.apfreq2.SetVal(1900000000.0, False))
+                                                    WaitFor(Function() dual.Query("SOUR2:FREQ?") = "1900000000", 3000, "channel 2")
+                                                    UI(Sub() Form.Apphase2.SetVal(45, False))
+                                                    WaitFor(Function() dual.Query("SOUR2:PHAS:ADJ?") = "45", 3000, "channel 2 phase")
+                                                    Check(Form.cbFreqLock, True) ' offset 100 MHz
+                                                    UI(Sub() Form.apfreq1b.SetVal(2500000000.0, False))
+                                                    WaitFor(Function() dual.Query("SOUR2:FREQ?") = "2400000000", 3000, "channel 2 following at its offset")
+                                                    Dim min2 = UI(Function() Form.apfreq2.MinVal)
+                                                    UI(Sub() Form.apfreq1b.SetVal(min2 + 1000, False)) ' channel 2 would fall below its range
+                                                    Settle()
+                                                    Assert.Equal(2500000000.0, UI(Function() Form.apfreq1b.GetVal()))
+                                                    Assert.Equal("2500000000", dual.Query("FREQ?"))
+                                                    Check(Form.cbFreqLock, False)
+                                                    Click(Form.btnFreqSync)
+                                                    WaitFor(Function() dual.Query("SOUR2:FREQ?") = "2500000000", 3000, "channel 2 synced")
+                                                End Sub)
     End Sub
 End Class

@@ -148,23 +148,14 @@ Public Class DebugTests
     <Fact>
     Public Sub TableUploadsAndDownload_BelowFirmware0_4_33_AskForAnUpdate_PollingResumes()
         WithDebugGui(Sub()
-                         Using old As New StandIn("127.0.0.2", "111-005000011-0002", "--fw 0.4.20")
-                             Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
-                             Try
-                                 Disconnect()
-                                 Click(Form.toolfind)
-                                 Connect("127.0.0.2")
-                                 For Each b In {Form.btnCalUpload, Form.btnSynthlutUpload, Form.btnCalDownload}
-                                     Click(b)
-                                     Assert.Contains("Please update firmware first!", Answer())
-                                     Dim n = old.Count("OUTP:STAT?")
-                                     WaitFor(Function() old.Count("OUTP:STAT?") > n, 3000, "polling after the refusal")
-                                 Next
-                                 Disconnect()
-                             Finally
-                                 Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
-                             End Try
-                         End Using
+                         ConnectedToSecond("111-005000011-0002", Sub(old)
+                                                                     For Each b In {Form.btnCalUpload, Form.btnSynthlutUpload, Form.btnCalDownload}
+                                                                         Click(b)
+                                                                         Assert.Contains("Please update firmware first!", Answer())
+                                                                         Dim n = old.Count("OUTP:STAT?")
+                                                                         WaitFor(Function() old.Count("OUTP:STAT?") > n, 3000, "polling after the refusal")
+                                                                     Next
+                                                                 End Sub, "--fw 0.4.20")
                          Click(Form.toolfind)
                          Connect()
                      End Sub)

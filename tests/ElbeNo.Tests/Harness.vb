@@ -206,6 +206,26 @@ Public Module Gui
         End If
     End Sub
 
+    ''' <summary>
+    ''' Starts a second stand-in on 127.0.0.2, lists it beside the first (the program's search finds
+    ''' both) and connects it; runs body, then disconnects and leaves the first listed alone.
+    ''' </summary>
+    Public Sub ConnectedToSecond(serial As String, body As Action(Of StandIn), Optional extra As String = "")
+        Start()
+        Using second As New StandIn("127.0.0.2", serial, extra)
+            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
+            Try
+                Disconnect()
+                Click(Form.toolfind)
+                Connect("127.0.0.2")
+                body(second)
+                Disconnect()
+            Finally
+                Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Waits while the program's busy window is up: it disables the tabs, as a user sees.</summary>
     Public Sub Idle()
         WaitFor(Function() Not UI(Function() Form.busyWin.Visible), 15000, "the busy window to close")

@@ -44,39 +44,34 @@ Public Class JoinedPartsTests
     <InlineData("127.0.0.1", "111-005000011-0001")>
     <InlineData("127.0.0.2", "111-005000004-0001")>
     Public Sub ReferenceTab_IsIndex4AndRereadsTheInstrumentOnEntry(host As String, serial As String)
-        Dim second = If(host = "127.0.0.1", Nothing, New StandIn(host, serial))
-        Gui.Start()
-        Try
-            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.2")
-            Disconnect()
-            Click(Form.toolfind)
-            Connect(host)
-            Dim dev = If(second, Instrument)
-            Reveal(Form.tbCW)
-            dev.Send("ROSC:OUTP ON")
-            dev.Send("SOUR2:ROSC:OUTP ON")
-            Reveal(Form.tbreference)
-            Assert.Equal(4, UI(Function() Form.tabs.SelectedIndex))
-            WaitFor(Function() UI(Function() Form.rbRefOutp10.Checked), 3000, "the reference output read on entry")
-            If second IsNot Nothing Then
-                WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
-                Check(Form.rbRefInt2) ' J46: channel 2's own reference source
-                Check(Form.rbRefExt2)
-                WaitFor(Function() second.Query("SOUR2:ROSC:SOUR?") = "EXT", 3000, "SOUR2:ROSC:SOUR EXT")
-                Assert.Equal("INT", second.Query("ROSC:SOUR?"))
-                UI(Sub() Form.apfref2.SetVal(20, False))
-                WaitFor(Function() second.Query("SOUR2:ROSC:EXT:FREQ?") = "20000000", 3000, "channel 2's external frequency")
-                Check(Form.rbRefOutp1002)
-                WaitFor(Function() second.Query("SOUR2:ROSC:OUTP:FREQ?") = "100000000", 3000, "channel 2's 100 MHz output")
-                Check(Form.rbRefOutpDis2)
-                WaitFor(Function() second.Query("SOUR2:ROSC:OUTP?") = "0", 3000, "channel 2's output off")
-                Check(Form.rbRefInt2)
-            End If
-            Disconnect()
-        Finally
-            Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
-            second?.Dispose()
-        End Try
+        Dim readOnEntry = Sub(dev As StandIn)
+                              Reveal(Form.tbCW)
+                              dev.Send("ROSC:OUTP ON")
+                              dev.Send("SOUR2:ROSC:OUTP ON")
+                              Reveal(Form.tbreference)
+                              Assert.Equal(4, UI(Function() Form.tabs.SelectedIndex))
+                              WaitFor(Function() UI(Function() Form.rbRefOutp10.Checked), 3000, "the reference output read on entry")
+                          End Sub
+        If host = "127.0.0.1" Then
+            Connect()
+            readOnEntry(Instrument)
+            Exit Sub
+        End If
+        ConnectedToSecond(serial, Sub(second)
+                                      readOnEntry(second)
+                                      WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
+                                      Check(Form.rbRefInt2) ' J46: channel 2's own reference source
+                                      Check(Form.rbRefExt2)
+                                      WaitFor(Function() second.Query("SOUR2:ROSC:SOUR?") = "EXT", 3000, "SOUR2:ROSC:SOUR EXT")
+                                      Assert.Equal("INT", second.Query("ROSC:SOUR?"))
+                                      UI(Sub() Form.apfref2.SetVal(20, False))
+                                      WaitFor(Function() second.Query("SOUR2:ROSC:EXT:FREQ?") = "20000000", 3000, "channel 2's external frequency")
+                                      Check(Form.rbRefOutp1002)
+                                      WaitFor(Function() second.Query("SOUR2:ROSC:OUTP:FREQ?") = "100000000", 3000, "channel 2's 100 MHz output")
+                                      Check(Form.rbRefOutpDis2)
+                                      WaitFor(Function() second.Query("SOUR2:ROSC:OUTP?") = "0", 3000, "channel 2's output off")
+                                      Check(Form.rbRefInt2)
+                                  End Sub)
     End Sub
 
     <Fact>

@@ -2,6 +2,14 @@
 <Collection("GUI")>
 Public Class ModulationTests
 
+    ''' <summary>Checks each shape button in turn and waits for the shape the instrument then holds.</summary>
+    Private Shared Sub EachShape(query As String, shapes As (RadioButton, String)())
+        For Each shape In shapes
+            Check(shape.Item1)
+            WaitFor(Function() Instrument.Query(query) = shape.Item2, 3000, query & " " & shape.Item2)
+        Next
+    End Sub
+
     <Fact>
     Public Sub Pulse_WidthJumpIsRereadWhenAccepted_FallsBackWhenRefused_UnitsSwitch()
         Connect()
@@ -81,10 +89,7 @@ Public Class ModulationTests
     Public Sub Fm_ShapesCoupling_DcRereadHalvesAValueOverTheMaximum_OnAndOff()
         Connect()
         Check(Form.rbFmpmSourInt)
-        For Each shape In {(Form.rbFmTriangleShape, "TRI"), (Form.rbFmRampUpShape, "RU"), (Form.rbFmRampDownShape, "RD"), (Form.rbFmFsShape, "SQU"), (Form.rbFmSineShape, "SINE")}
-            Check(shape.Item1)
-            WaitFor(Function() Instrument.Query("FM:INT:SHAP?") = shape.Item2, 3000, "FM:INT:SHAP " & shape.Item2)
-        Next
+        EachShape("FM:INT:SHAP?", {(Form.rbFmTriangleShape, "TRI"), (Form.rbFmRampUpShape, "RU"), (Form.rbFmRampDownShape, "RD"), (Form.rbFmFsShape, "SQU"), (Form.rbFmSineShape, "SINE")})
         UI(Sub()
                Form.apFmPmFreq.SetVal(2000, False)
                Form.apFmSensDev.SetVal(100000, False) ' internal: the deviation
@@ -204,10 +209,7 @@ Public Class ModulationTests
     Public Sub Pm_ShapesRateDeviationOnAndOff_FmIsBlockedMeanwhile()
         Connect()
         Check(Form.rbPmExt, False)
-        For Each shape In {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")}
-            Check(shape.Item1)
-            WaitFor(Function() Instrument.Query("PM:INT:SHAP?") = shape.Item2, 3000, "PM:INT:SHAP " & shape.Item2)
-        Next
+        EachShape("PM:INT:SHAP?", {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")})
         UI(Sub()
                Form.pmFreq.SetVal(3000, False)
                Form.apPmSensDev.SetVal(5, False) ' internal: the deviation
