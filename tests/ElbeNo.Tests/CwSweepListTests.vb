@@ -144,6 +144,7 @@ Public Class CwSweepListTests
         Connect()
         Instrument.Send("MEM:FILE:LIST:WRITE")
         Instrument.Send("#10")
+        Assert.Equal("0", Instrument.Query("LIST:CURR:POIN?")) ' the block is stored before the program asks
         Check(Form.cbFreqModeList, True)
         Check(Form.cbPowModeList, True)
         Click(Form.btnLsweep)
@@ -152,6 +153,7 @@ Public Class CwSweepListTests
         Dim pts = "1e9;0;0.01;0" & vbLf & "2e9;0;0.01;0" & vbLf
         Instrument.Send("MEM:FILE:LIST:WRITE")
         Instrument.Send("#2" & pts.Length & pts)
+        Assert.Equal("2", Instrument.Query("LIST:CURR:POIN?"))
         Click(Form.btnLsweep)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "LIST" AndAlso Instrument.Query("POW:MODE?") = "LIST", 5000, "the list sweep")
         Assert.Equal("ON", UI(Function() Form.btnLsweep.Text))
