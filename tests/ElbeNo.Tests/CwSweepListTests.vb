@@ -142,18 +142,14 @@ Public Class CwSweepListTests
     <Fact>
     Public Sub ListSweep_EmptyRamAsks_StartsAndStopsWithFrequencyAndPower()
         Connect()
-        Instrument.Send("MEM:FILE:LIST:WRITE")
-        Instrument.Send("#10")
-        Assert.Equal("0", Instrument.Query("LIST:CURR:POIN?")) ' the block is stored before the program asks
+        Instrument.Send("MEM:FILE:LIST:WRITE" & vbLf & "#10")
         Check(Form.cbFreqModeList, True)
         Check(Form.cbPowModeList, True)
         Click(Form.btnLsweep)
         Assert.Contains("Start List anyway?", Answer(DialogResult.No))
         Assert.NotEqual("ON", UI(Function() Form.btnLsweep.Text))
         Dim pts = "1e9;0;0.01;0" & vbLf & "2e9;0;0.01;0" & vbLf
-        Instrument.Send("MEM:FILE:LIST:WRITE")
-        Instrument.Send("#2" & pts.Length & pts)
-        Assert.Equal("2", Instrument.Query("LIST:CURR:POIN?"))
+        Instrument.Send("MEM:FILE:LIST:WRITE" & vbLf & "#2" & pts.Length & pts)
         Click(Form.btnLsweep)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "LIST" AndAlso Instrument.Query("POW:MODE?") = "LIST", 5000, "the list sweep")
         Assert.Equal("ON", UI(Function() Form.btnLsweep.Text))

@@ -27,16 +27,19 @@ Public Class StandIn
         reader = New StreamReader(client.GetStream())
     End Sub
 
+    Private Sub Write(cmd As String)
+        Dim b = Text.Encoding.UTF8.GetBytes(cmd & vbLf)
+        client.GetStream().Write(b, 0, b.Length)
+    End Sub
+
+    ''' <summary>Sends a command and returns once the instrument has run it (a query on the same link follows it).</summary>
     Public Sub Send(cmd As String)
-        SyncLock Me
-            Dim b = Text.Encoding.UTF8.GetBytes(cmd & vbLf)
-            client.GetStream().Write(b, 0, b.Length)
-        End SyncLock
+        Query(cmd & vbLf & "SIM:COUN? SIM:SYNC")
     End Sub
 
     Public Function Query(cmd As String) As String
         SyncLock Me
-            Send(cmd)
+            Write(cmd)
             Return reader.ReadLine()
         End SyncLock
     End Function
