@@ -112,8 +112,11 @@ Public Class APSINcomm
 
         ' Abort running job / clear job queue
         CleaningUp = True
-        ' The thread must be gone before JobCur and the queue are touched without the lock.
+        ' The thread must be gone before JobCur and the queue are touched without the lock. Under
+        ' Mono only an interrupt ends a callback's wait in Parent.Invoke, which this thread would
+        ' never serve.
         thComm.Abort()
+        thComm.Interrupt()
         thComm.Join()
 
         ' Signal all pending jobs failed & call their callbacks

@@ -1,3 +1,5 @@
+Imports System.Threading
+
 ''' <summary>The job queue the jobs rest on (APSINcomm), driven through the program's own apsin_puts while the instrument is held up.</summary>
 <Collection("GUI")>
 Public Class JobQueueTests
@@ -43,6 +45,20 @@ Public Class JobQueueTests
         Finally
             Instrument.Freeze(False)
         End Try
+        Connect()
+    End Sub
+
+    <Fact>
+    Public Sub Disconnecting_WhileAJobsCallbackWaitsForTheWindow_EndsAndConnectsAgain()
+        Connect()
+        Later(Sub()
+                  Form.apsin_puts("PHAS:ADJ 5 DEG")
+                  Thread.Sleep(500) ' the write is done: its callback waits for this (busy) window
+                  Form.btnConnect.PerformClick()
+              End Sub)
+        Assert.True(Form.BeginInvoke(New Action(Sub()
+                                                 End Sub)).AsyncWaitHandle.WaitOne(10000), "the window answers again")
+        Assert.False(UI(Function() Form.apc.connected()))
         Connect()
     End Sub
 
