@@ -11,12 +11,8 @@ Public Class ExitTests
             run.Start("127.0.0.3")
             WaitFor(Function() dev.Count("SYST:COMM:SOCK:ECHO OFF") = 1, 30000, "the automatic connection")
             WaitFor(Function() dev.Count("OUTP:STAT?") > 5, 30000, "the status polling")
-            run.Keys("^Fabrikam$", "Escape") ' the main window
-            For i = 1 To 3
-                run.Keys("^Exit$", "Return") ' Yes, the default button of the question
-                If run.Proc.WaitForExit(8000) Then Exit For
-            Next
-            Assert.True(run.Proc.HasExited, "the program ended")
+            ' Escape in the main window, then Yes (the question's default button)
+            run.KeysUntil(Function() run.Proc.HasExited, "the end of the program", "^Fabrikam$", "Escape", "^Exit$", "Return")
             ' saved on the way out: the settings the form writes, e.g. the frequency sweep keys
             Dim saved = ElbeNo.SerializationHelper.getSerialData(run.DataDir)
             Assert.True(saved.fsweep.ContainsKey("del"))

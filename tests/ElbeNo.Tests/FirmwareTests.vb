@@ -43,17 +43,15 @@ Public Class FirmwareTests
             Using run As New ProgramRun()
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
                 ' J13: F9 offers the newer GUI; Yes downloads the installer (which cannot run here)
-                run.Keys("^Fabrikam$", "F9")
-                run.Keys("^Auto Update$", "Return")
                 Dim installer = Path.Combine(run.DataDir, "SignalGeneratorGui", "guiinstaller.msi")
-                WaitFor(Function() File.Exists(installer) AndAlso File.ReadAllBytes(installer).SequenceEqual(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi"))), 10000, "the downloaded installer")
+                run.KeysUntil(Function() File.Exists(installer) AndAlso File.ReadAllBytes(installer).SequenceEqual(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi"))), "the downloaded installer",
+                              "^Fabrikam$", "F9", "^Auto Update$", "Return")
             End Using
             Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
                 run.AutoConnectTo("111-005000011-0001")
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
                 ' J23: after the connect the newer firmware is offered; Yes downloads and sends it
-                run.Keys("^Firmware Update$", "Return")
-                WaitFor(Function() dev.Count("DIAG:FW:UPD") = 1, 30000, "the online firmware sent")
+                run.KeysUntil(Function() dev.Count("DIAG:FW:UPD") = 1, "the online firmware sent", "^Firmware Update$", "Return")
                 Using md5 = Security.Cryptography.MD5.Create()
                     Dim pkg = File.ReadAllBytes(Path.Combine(files, "downloads", "APSIN6010.tar"))
                     Assert.Equal(pkg.Length & "," & BitConverter.ToString(md5.ComputeHash(pkg)).Replace("-", ""), dev.Query("SIM:BLOB? DIAG:FW:DATA"))

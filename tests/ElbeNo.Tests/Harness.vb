@@ -378,10 +378,28 @@ Public Class ProgramRun
 
     ''' <summary>Sends keys to the program's window with xdotool, as a user types them.</summary>
     Public Sub Keys(title As String, ParamArray keys As String())
-        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ windowfocus --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False}
+        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ sleep 1 windowfocus --sync key --delay 200 " & String.Join(" ", keys)) With {.UseShellExecute = False}
         psi.EnvironmentVariables("DISPLAY") = display
         Dim p = Process.Start(psi)
         If Not p.WaitForExit(10000) Then p.Kill()
+    End Sub
+
+    ''' <summary>
+    ''' Presses the keys in the windows so titled (title, key, title, key ...), in turn, until done
+    ''' holds: a key sent to a window that has just opened can arrive before its focus does.
+    ''' </summary>
+    Public Sub KeysUntil(done As Func(Of Boolean), what As String, ParamArray titlesAndKeys As String())
+        For attempt = 1 To 4
+            For i = 0 To titlesAndKeys.Length - 1 Step 2
+                Keys(titlesAndKeys(i), titlesAndKeys(i + 1))
+            Next
+            Dim sw = Stopwatch.StartNew()
+            While sw.ElapsedMilliseconds < 8000
+                If done() Then Exit Sub
+                Thread.Sleep(100)
+            End While
+        Next
+        Throw New TimeoutException("timed out waiting for " & what)
     End Sub
 
     ''' <summary>Clicks at a point of the program's window, as a user does.</summary>
