@@ -206,7 +206,7 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub Pm_ShapesRateDeviationOnAndOff_FmIsBlockedMeanwhile()
+    Public Sub Pm_ShapesRateDeviationSourcesOnAndOff_FmIsBlockedMeanwhile()
         Connect()
         Check(Form.rbPmExt, False)
         EachShape("PM:INT:SHAP?", {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")})
@@ -218,6 +218,13 @@ Public Class ModulationTests
         Click(Form.btnPmStat)
         WaitFor(Function() Instrument.Query("PM:STAT?") = "1", 3000, "PM on")
         Assert.False(UI(Function() Form.btnFmStat.Enabled)) ' the conflict rules
+        Check(Form.rbPmExt)
+        WaitFor(Function() Instrument.Query("PM:SOUR?") = "EXT" AndAlso Instrument.Query("PM:STAT?") = "1", 3000, "PM:SOUR EXT, on again after the switch")
+        UI(Sub() Form.apPmSensDev.SetVal(90, False)) ' external: the sensitivity
+        WaitFor(Function() Instrument.Query("PM:SENS?") = "90", 3000, "PM:SENS")
+        Check(Form.rbPmInt)
+        WaitFor(Function() Instrument.Query("PM:SOUR?") = "INT", 3000, "PM:SOUR INT")
+        Assert.Equal(5, UI(Function() Form.apPmSensDev.GetVal())) ' the deviation kept for the internal source
         Click(Form.btnPmStat)
         WaitFor(Function() Instrument.Query("PM:STAT?") = "0", 3000, "PM off")
         Assert.True(UI(Function() Form.btnFmStat.Enabled))
@@ -277,7 +284,7 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
-    Public Sub VorAndIls_StartAndStopATestMode()
+    Public Sub VorAndIls_StartAndStopATestMode_ManualValuesAreSentAndReadBack()
         Connect()
         Check(Form.rbVorNorth)
         Click(Form.btnVORstart)
@@ -290,5 +297,17 @@ Public Class ModulationTests
         WaitFor(Function() Instrument.Query("ILS:LOC?") = "1" AndAlso Instrument.Query("ILS:LOC:TEST?") = "DDM0", 3000, "ILS localizer centre line")
         Click(Form.ILSstart)
         WaitFor(Function() Instrument.Query("ILS:LOC?") = "0", 3000, "ILS off")
+        Check(Form.rbVorMan)
+        Assert.True(UI(Function() Form.Apc_VorAm0.Enabled))
+        UI(Sub()
+               Form.Apc_VorAm0.SetVal(30, False)
+               Form.Apc_VorBear.SetVal(90, False) ' sent in radians
+           End Sub)
+        WaitFor(Function() Instrument.Query("VOR:AM0?") = "0.3" AndAlso Math.Abs(Double.Parse(Instrument.Query("VOR:BEAR?"), Globalization.CultureInfo.InvariantCulture) - Math.PI / 2) < 0.000001, 3000, "the manual VOR values")
+        Settle()
+        Assert.Equal(90, UI(Function() Form.Apc_VorBear.GetVal()), 3) ' read back in degrees
+        Check(Form.rbLocMan)
+        UI(Sub() Form.Apc_IlsAm1.SetVal(20, False))
+        WaitFor(Function() Instrument.Query("ILS:LOC:AM1?") = "0.2", 3000, "the manual localizer 150 Hz depth")
     End Sub
 End Class
