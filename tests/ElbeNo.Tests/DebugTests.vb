@@ -67,13 +67,15 @@ Public Class DebugTests
     End Sub
 
     <Fact>
-    Public Sub PollSystErr_DrainsTheErrorQueue()
+    Public Sub PollSystErr_ShowsTheInstrumentsErrors_NoStopsIt()
         WithDebugGui(Sub()
                          Check(Form.cbPollSystErr, True)
                          Instrument.Send("SIM:ERR -113,""Undefined header""")
-                         Instrument.Send("SIM:ERR -222,""Data out of range""")
-                         WaitFor(Function() Instrument.Query("SYST:ERR?") = "0,""No error""", 5000, "the drained queue")
-                         Check(Form.cbPollSystErr, False)
+                         Dim shown = Answer(DialogResult.No)
+                         Assert.Contains("-113,""Undefined header""", shown)
+                         Assert.Contains("Continue SYST:ERR-polling?", shown)
+                         Assert.False(UI(Function() Form.cbPollSystErr.Checked))
+                         Assert.Equal("0,""No error""", Instrument.Query("SYST:ERR?")) ' drained by the program
                      End Sub)
     End Sub
 
