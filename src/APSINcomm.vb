@@ -113,11 +113,12 @@ Public Class APSINcomm
         ' Abort running job / clear job queue
         CleaningUp = True
         ' The thread must be gone before JobCur and the queue are touched without the lock. Under
-        ' Mono only an interrupt ends a callback's wait in Parent.Invoke, which this thread would
-        ' never serve.
+        ' Mono the abort does not end a callback's wait in Parent.Invoke, which this thread never
+        ' serves; an interrupt does, once the callback waits.
         thComm.Abort()
-        thComm.Interrupt()
-        thComm.Join()
+        While Not thComm.Join(50)
+            thComm.Interrupt()
+        End While
 
         ' Signal all pending jobs failed & call their callbacks
         If JobCur IsNot Nothing Then

@@ -74,7 +74,7 @@ Public Class DebugTests
                          Dim shown = Answer(DialogResult.No)
                          Assert.Contains("-113,""Undefined header""", shown)
                          Assert.Contains("Continue SYST:ERR-polling?", shown)
-                         Assert.False(UI(Function() Form.cbPollSystErr.Checked))
+                         WaitFor(Function() Not UI(Function() Form.cbPollSystErr.Checked), 3000, "the error queue polling stopped")
                          Assert.Equal("0,""No error""", Instrument.Query("SYST:ERR?")) ' drained by the program
                      End Sub)
     End Sub
