@@ -188,18 +188,14 @@ End Class
 Public Class DebugGui
     Implements IDisposable
 
-    Private Shared Sub Private_(name As String)
-        UI(Sub() GetType(ElbeNo.ElbeNo).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Nothing))
-    End Sub
-
     Public Sub New()
         Connect()
         Dim dir = CStr(UI(Function() GetType(ElbeNo.ElbeNo).GetField("my_application_path", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form)))
         Dim data = ElbeNo.SerializationHelper.getSerialData(dir)
         ElbeNo.SerializationHelper.writeToFile(data, "tool", "lastTab", "123")
         ElbeNo.SerializationHelper.setSerialData(data, dir)
-        Private_("lookForDebugMode")
-        Private_("loadAndDisTabs")
+        CallForm("lookForDebugMode")
+        CallForm("loadAndDisTabs")
         Disconnect() ' connected again, the status polling includes the debug readouts
         Connect()
     End Sub

@@ -255,6 +255,11 @@ Public Module Gui
         Settle(300)
     End Sub
 
+    ''' <summary>Runs a private method of the main form on its thread, as the form calls it itself.</summary>
+    Public Function CallForm(name As String) As Object
+        Return UI(Function() GetType(ElbeNo.ElbeNo).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Nothing))
+    End Function
+
     ''' <summary>A key pressed in the main window (F1, F2, F3, F9, Esc), without waiting for what it opens.</summary>
     Public Sub Key(k As Keys)
         Later(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {New KeyEventArgs(k)}))

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>J15, J20, J39, J45, J12: the parts that nothing started, and the settings keys.</summary>
 <Collection("GUI")>
 Public Class JoinedPartsTests
@@ -77,17 +75,16 @@ Public Class JoinedPartsTests
     <Fact>
     Public Sub Settings_KeepTheFrequencySweepOffTimeAndAFractionalSweepPower()
         Connect()
-        Dim call_ = Sub(name As String) UI(Sub() GetType(ElbeNo.ElbeNo).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, Nothing))
         UI(Sub()
                Form.FrSwOffT.Text = "7"
                Form.apPowStar.SetVal(-10.5, True)
            End Sub)
-        call_("saveform")
+        CallForm("saveform")
         UI(Sub()
                Form.FrSwOffT.Text = "1"
                Form.apPowStar.SetVal(0, True)
            End Sub)
-        call_("loadconfig")
+        CallForm("loadconfig")
         Assert.Equal("7", UI(Function() Form.FrSwOffT.Text))
         Assert.Equal(-10.5, UI(Function() Form.apPowStar.GetVal()))
     End Sub

@@ -117,10 +117,10 @@ Public Class ModulationTests
     <Fact>
     Public Sub FmSensitivityAndPmDeviationLimits_FollowTheCarrierBandAndCoupling()
         Connect()
-        Dim limit = Function(name As String, hz As Double) UI(Function()
-                                                                  Form.Apfreq1.SetVal(hz, True)
-                                                                  Return CDbl(GetType(ElbeNo.ElbeNo).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, Nothing))
-                                                              End Function)
+        Dim limit = Function(name As String, hz As Double)
+                        UI(Sub() Form.Apfreq1.SetVal(hz, True))
+                        Return CDbl(CallForm(name))
+                    End Function
         Try
             Check(Form.rbFmCoupAc)
             Assert.Equal(50000000.0, limit("fmSensRange", 3000000000.0))
