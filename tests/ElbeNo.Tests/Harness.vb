@@ -149,7 +149,7 @@ Public Module Gui
 
     Private Function OpenDialogTexts() As String
         Try
-            Return String.Concat(Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form).Select(Function(f) " [open: " & f.Text & " " & AllText(f) & "]"))
+            Return String.Concat(Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form AndAlso f.Visible).Select(Function(f) " [open: " & f.Text & " " & AllText(f) & "]"))
         Catch
             Return ""
         End Try

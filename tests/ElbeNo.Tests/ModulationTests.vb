@@ -208,7 +208,7 @@ Public Class ModulationTests
     <Fact>
     Public Sub Pm_ShapesRateDeviationSourcesOnAndOff_FmIsBlockedMeanwhile()
         Connect()
-        Check(Form.rbPmExt, False)
+        Check(Form.rbPmInt)
         EachShape("PM:INT:SHAP?", {(Form.rbPmRdShape, "RD"), (Form.rbPmRuShape, "RU"), (Form.rbPmSquShape, "SQU"), (Form.rbPmTriShape, "TRI"), (Form.rbPmSineShape, "SINE")})
         UI(Sub()
                Form.pmFreq.SetVal(3000, False)
@@ -304,8 +304,7 @@ Public Class ModulationTests
                Form.Apc_VorBear.SetVal(90, False) ' sent in radians
            End Sub)
         WaitFor(Function() Instrument.Query("VOR:AM0?") = "0.3" AndAlso Math.Abs(Double.Parse(Instrument.Query("VOR:BEAR?"), Globalization.CultureInfo.InvariantCulture) - Math.PI / 2) < 0.000001, 3000, "the manual VOR values")
-        Settle()
-        Assert.Equal(90, UI(Function() Form.Apc_VorBear.GetVal()), 3) ' read back in degrees
+        WaitFor(Function() Math.Abs(UI(Function() Form.Apc_VorBear.GetVal()) - 90) < 0.001, 3000, "the bearing read back in degrees")
         Check(Form.rbLocMan)
         UI(Sub() Form.Apc_IlsAm1.SetVal(20, False))
         WaitFor(Function() Instrument.Query("ILS:LOC:AM1?") = "0.2", 3000, "the manual localizer 150 Hz depth")
