@@ -4,7 +4,6 @@
 # while the process shuts down, after every result is in.
 set -e
 cd "$(dirname "$0")"
-pkill -f "SignalGenerator.exe --host 127.0.0.[0-9]* --port 5125" || true
 dotnet build tests/ElbeNo.Tests/ElbeNo.Tests.vbproj -v q -nologo
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all XDG_DATA_HOME="$(mktemp -d)"

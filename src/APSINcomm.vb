@@ -405,6 +405,9 @@ Public Class APSINcomm
                     JobCur = Nothing
                 Catch e As ThreadAbortException
                     Quit = True
+                Catch e As ThreadInterruptedException
+                    ' close interrupts a callback's wait for the window: the thread ends as on an abort
+                    Quit = True
                 End Try
             End While
         End While

@@ -195,12 +195,15 @@ Partial Public Class PulmBitEditor
         PulmBitsEditor.Text = BinToHex(bits)
         scr = False
         showBinString(bits, startBit)
+        scr = True
+        NumericUpDown1.Value = bits.Length - startBit ' the pattern's own bits, without the unused start bits
+        scr = False
         Label7.Text = "Startbit= " & startBit.ToString()
         Show(owner)
     End Sub
 
     ''' <summary>Each hex digit as 4 bits, most significant first: "A3" gives "10100011".</summary>
-    Public Shared Function HexToBin(ByVal hex As String) As String
+    Private Shared Function HexToBin(ByVal hex As String) As String
         Dim sb As New StringBuilder
         For Each c In hex
             sb.Append(Convert.ToString(Convert.ToInt32(c.ToString, 16), 2).PadLeft(4, "0"c))
@@ -209,7 +212,7 @@ Partial Public Class PulmBitEditor
     End Function
 
     ''' <summary>Bits to upper-case hex, padded with zeros at the front to whole digits: "101" gives "5".</summary>
-    Public Shared Function BinToHex(ByVal bin As String) As String
+    Private Shared Function BinToHex(ByVal bin As String) As String
         Dim sb As New StringBuilder
         bin = bin.PadLeft(((bin.Length + 3) \ 4) * 4, "0"c)
         For i = 0 To bin.Length - 4 Step 4

@@ -61,7 +61,7 @@ Partial Public Class ElbeNo
                 Apfreq1.maxfreq = APSINsettings.range_settings.FREQ_MAX
                 apfreq1b.MaxVal = APSINsettings.range_settings.FREQ_MAX
                 apfreq2.MaxVal = APSINsettings.range_settings.FREQ_MAX
-                ChirpCenterFreq.MaxVal = APSINsettings.range_settings.FREQ_MAX
+                ChirpCenterFreq.MaxVal = APSINsettings.range_settings.FREQ_MAX / 1000000 ' the field holds MHz
             End If
 
             apfstartfreq.MaxVal = APSINsettings.range_settings.FREQ_MAX
@@ -317,7 +317,7 @@ Partial Public Class ElbeNo
             'check if GPIB is correct:
             busyWinInProgress()
             If IPAddr Is Nothing = False Then
-                If IPAddr.Contains("GPIB") Then
+                If IPAddr.Contains("GPIB") Or IPAddr.Contains("USB") Then
 
                     'IDN
                     Dim qstr As String = "*IDN?"
@@ -340,6 +340,7 @@ Partial Public Class ElbeNo
                             End If
                         Next
                     Else ' delete wrong GPIB Adress!
+                        apc.close(CInt(scanGPIBbox.Checked))
                         device_list.removeDevice(device_list.getConDev())
                         busyWinDoHide()
                         MsgBox("Wrong GPIB Adress")
@@ -378,27 +379,7 @@ Partial Public Class ElbeNo
             busyWinInProgress()
             busyWinInProgress(2)
             SetAndGetAPSINSettings()
-            txtRecv1.Image = My.Resources.PlayHS
-            status_text.Text = "Ready"
-            btnConnect.Text = "&Disconnect" 'rename connect button
-            btnConnectTo.Enabled = False
-            busyWinInProgress()
-            If device_list.Device(device_list.getConDev).IP.Contains("GPIB") Then
-                txtRecv1.Text = "Connection established to " + Strings.Left(device_list.Device(device_list.getConDev).IP, 47) + " via " + device_list.Device(device_list.getConDev).connectionType
-                status_text.Text = "Ready"
-            ElseIf device_list.Device(device_list.getConDev).IP.Contains("USB") Then
-                txtRecv1.Text = "Connection established to " + Strings.Left(device_list.Device(device_list.getConDev).IP, 47) + " via " + device_list.Device(device_list.getConDev).connectionType
-                status_text.Text = "Ready"
-                tbIPAddr.Text = "USB"
-            Else
-                tbIPAddr.Text = device_list.Device(device_list.getConDev).IP
-                txtRecv1.Text = "Connection established to " + device_list.Device(device_list.getConDev).IP + " via " + device_list.Device(device_list.getConDev).connectionType
-            End If
-            ConnectToolStripMenuItem.Text = "&Disconnect"
-            toolconnect.Image = My.Resources.landisconnect
-            toolconnect.Text = "Disconnect"
-            toolconnect2.Image = My.Resources.landisconnect
-            toolconnect2.Text = "Disconnect"
+            ShowConnected()
 
 
             markAP(apc.ConnectedIP, True)
@@ -422,6 +403,31 @@ Partial Public Class ElbeNo
 
 #End Region
 
+
+    ''' <summary>Labels the window with the open connection (status bar, connect buttons and menu).</summary>
+    Private Sub ShowConnected()
+        txtRecv1.Image = My.Resources.PlayHS
+        status_text.Text = "Ready"
+        btnConnect.Text = "&Disconnect" 'rename connect button
+        btnConnectTo.Enabled = False
+        busyWinInProgress()
+        If device_list.Device(device_list.getConDev).IP.Contains("GPIB") Then
+            txtRecv1.Text = "Connection established to " + Strings.Left(device_list.Device(device_list.getConDev).IP, 47) + " via " + device_list.Device(device_list.getConDev).connectionType
+            status_text.Text = "Ready"
+        ElseIf device_list.Device(device_list.getConDev).IP.Contains("USB") Then
+            txtRecv1.Text = "Connection established to " + Strings.Left(device_list.Device(device_list.getConDev).IP, 47) + " via " + device_list.Device(device_list.getConDev).connectionType
+            status_text.Text = "Ready"
+            tbIPAddr.Text = "USB"
+        Else
+            tbIPAddr.Text = device_list.Device(device_list.getConDev).IP
+            txtRecv1.Text = "Connection established to " + device_list.Device(device_list.getConDev).IP + " via " + device_list.Device(device_list.getConDev).connectionType
+        End If
+        ConnectToolStripMenuItem.Text = "&Disconnect"
+        toolconnect.Image = My.Resources.landisconnect
+        toolconnect.Text = "Disconnect"
+        toolconnect2.Image = My.Resources.landisconnect
+        toolconnect2.Text = "Disconnect"
+    End Sub
 
 #Region "LowerLevel GUI Functions"
 
@@ -553,7 +559,7 @@ Partial Public Class ElbeNo
             apsyn = False
             Appwr1.Enabled = True
             noIlsVor = False
-            ChirpCenterFreq.MaxVal = APSINsettings.range_settings.FREQ_MAX
+            ChirpCenterFreq.MaxVal = APSINsettings.range_settings.FREQ_MAX / 1000000 ' the field holds MHz
             isRoscOutpDiff = False
 
             rbRefOutp100.Enabled = False

@@ -553,11 +553,7 @@ Partial Public Class ElbeNo
     Private Sub outpstatcb(ByVal result As ViStatus, ByVal rcvstr As String)
         ' On a failed query the button keeps its previous state.
         If result = ViStatus.VI_SUCCESS Then
-            If APConv.StrToB(rcvstr) Then
-                setBtnOn(btnrfonoff)
-            Else
-                setBtnOff(btnrfonoff)
-            End If
+            handleRFOnOff(APConv.StrToB(rcvstr))
         End If
     End Sub
     Private Sub pulmintwidthcb(ByVal result As ViStatus, ByVal rcvstr As String)

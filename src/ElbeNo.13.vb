@@ -834,6 +834,7 @@ Partial Public Class ElbeNo
                 apsin_puts("*RST")
                 SetGUIDefaults()
                 SetAndGetAPSINSettings()
+                ShowConnected()
             End If
         End If
 
@@ -846,8 +847,8 @@ Partial Public Class ElbeNo
 
                 apsin_puts("*RST")
 
-                ' connection most probably lost at this stage
-                CloseConnection(True)
+                ' connection most probably lost at this stage; closed once the queue has sent the *RST
+                apc.AJob(New APWAITFORDONE(Sub() CloseConnection(True)))
             End If
 
 

@@ -442,8 +442,7 @@ Partial Public Class ElbeNo
     Private Sub exportconf()
         ' Saving first makes the exported file reflect the panel as it is now.
         saveform()
-        sfdconfig.ShowDialog()
-        Dim ret As String = sfdconfig.FileName
+        Dim ret As String = If(sfdconfig.ShowDialog() = DialogResult.OK, sfdconfig.FileName, "") ' Cancel does nothing
         If ret <> "" Then
             If my_application_path <> "" Then
                 ' The copy assumes the settings file is gui_defaults.gds in my_application_path.
@@ -461,8 +460,7 @@ Partial Public Class ElbeNo
     ''' </summary>
     ''' <param name="id">Must be 0!</param>
     Private Sub importconf(ByVal id As Integer)
-        opfconfig.ShowDialog()
-        Dim ret As String = opfconfig.FileName
+        Dim ret As String = If(opfconfig.ShowDialog() = DialogResult.OK, opfconfig.FileName, "") ' Cancel does nothing
         If ret <> "" Then
             If my_application_path <> "" Then
                 ' The current settings file is overwritten before loading, so the previous

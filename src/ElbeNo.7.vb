@@ -223,7 +223,7 @@ Partial Public Class ElbeNo
                 ' which case a follow-up query decides.
                 If APConv.StrToB(rcvBuf) Then
                     If isRoscOutpDiff Then
-                        apc.AJob(New APQUERY("ROSC:OUTP:FREQ?", AddressOf QueryRefOutpCallback2b))
+                        apc.AJob(New APQUERY("SOUR2:ROSC:OUTP:FREQ?", AddressOf QueryRefOutpCallback2b))
                     Else
                         rbRefOutp102.Checked = True
                     End If

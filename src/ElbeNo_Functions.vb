@@ -40,7 +40,7 @@ Partial Public Class ElbeNo
             apsin_puts("AM:SOUR INT")
             If (wasAmOn) Then
                 setBtnOn(btnAMStat)
-                apsin_puts("AM:SOUR INT")
+                apsin_puts("AM:STAT ON")
                 setSLM(SLMEnum.AM_INT)
             End If
             ' The AM conflict state is updated only when the opposite source is listed as
@@ -59,7 +59,7 @@ Partial Public Class ElbeNo
             If conflictsList.Contains("AM INT") Then conflictAMExt(False)
             If (wasAmOn) Then
                 setBtnOn(btnAMStat)
-                apsin_puts("AM:SOUR EXT")
+                apsin_puts("AM:STAT ON")
                 setSLM(SLMEnum.AM_EXT)
             End If
 

@@ -4,8 +4,9 @@ Imports System.ComponentModel
 ''' Numeric entry field of the tabs: one digit per position, a decimal point, an optional sign and
 ''' unit. A digit is stepped by its weight (with carry) by clicking above or below it, or with the
 ''' Up/Down keys once it is selected; a selected digit is overwritten by typing 0-9, and '+'/'-'
-''' set the sign. The value is held within MinVal..MaxVal (AllowOverrun wraps a step around).
-''' SetVal(x, True) sets x silently; a user edit or SetVal(x, False) raises ValueChanged once.
+''' set the sign. A user edit is held within MinVal..MaxVal (AllowOverrun wraps a step around);
+''' SetVal keeps the value it is given, as the program clamps its values itself after it changes a
+''' range. SetVal(x, True) sets x silently; a user edit or SetVal(x, False) raises ValueChanged once.
 ''' </summary>
 <DefaultEvent("ValueChanged")>
 Public Class apc_small
@@ -129,18 +130,18 @@ Public Class apc_small
     End Function
 
     Public Sub SetVal(ByVal value As Double, ByVal quiet As Boolean)
-        ApplyValue(value, Not quiet)
+        ApplyValue(value, Not quiet, False)
     End Sub
 
     Protected Overridable Sub OnValueChanged()
         RaiseEvent ValueChanged()
     End Sub
 
-    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean)
+    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean, Optional ByVal clamp As Boolean = True)
         If Double.IsNaN(value) Then Exit Sub
         Dim res = If(_minStep > 0, _minStep, 10.0 ^ -_dFrac)
         value = Math.Round(Math.Round(value / res) * res, Math.Min(15, _dFrac + 3))
-        value = Math.Max(_min, Math.Min(_max, value))
+        If clamp Then value = Math.Max(_min, Math.Min(_max, value))
         Dim changed = value <> _val
         _val = value
         Invalidate()

@@ -272,62 +272,44 @@ int ap_comm_read(int link, uint8_t *buf, int count, int *ret) {
     return r;
 }
 
-/* Sends cmd (if any) as a line, then the n bytes of data as one definite-length block. */
-static int send_block(link_t *l, const char *cmd, FILE *f, const uint8_t *data, long n) {
-    int tmo = link_tmo(l), r = V_OK;
-    if (cmd && *cmd) {
-        r = send_all(l->fd, cmd, strlen(cmd), tmo);
-        if (r == V_OK && cmd[strlen(cmd) - 1] != '\n') r = send_all(l->fd, "\n", 1, tmo);
-    }
+/* Sends the file's n bytes as one definite-length block. */
+static int send_block(link_t *l, FILE *f, long n) {
+    int tmo = link_tmo(l), r;
     char head[32], num[24];
     snprintf(num, sizeof num, "%ld", n);
     snprintf(head, sizeof head, "#%d%s", (int)strlen(num), num);
-    if (r == V_OK) r = send_all(l->fd, head, strlen(head), tmo);
+    r = send_all(l->fd, head, strlen(head), tmo);
     char chunk[65536];
     for (long done = 0; r == V_OK && done < n;) {
         size_t k = (size_t)(n - done < (long)sizeof chunk ? n - done : (long)sizeof chunk);
-        if (f && fread(chunk, 1, k, f) != k) return V_SYS;
-        r = send_all(l->fd, f ? chunk : (const char *)data + done, k, tmo);
+        if (fread(chunk, 1, k, f) != k) return V_SYS;
+        r = send_all(l->fd, chunk, k, tmo);
         done += (long)k;
     }
     if (r == V_OK) r = send_all(l->fd, "\n", 1, tmo);
     return r;
 }
 
-static int send_file_block(int link, const uint8_t *cmd, const uint8_t *path) {
+int ap_comm_writeBlockFile_apHeader(int link, const uint8_t *path) {
     link_t *l = get_link(link);
     if (!l) return V_LOST;
-    char *p = in_str(path), *c = cmd ? in_str(cmd) : NULL;
+    char *p = in_str(path);
     FILE *f = open_path(p, "rb");
     int r = V_SYS;
     if (f) {
         fseek(f, 0, SEEK_END);
         long n = ftell(f);
         fseek(f, 0, SEEK_SET);
-        r = send_block(l, c, f, NULL, n);
+        r = send_block(l, f, n);
         fclose(f);
     }
     trace("writeBlockFile %d %s -> %d", link, p, r);
     free(p);
-    free(c);
     return r;
 }
 
-int ap_comm_writeBlockFile_apHeader(int link, const uint8_t *path) { return send_file_block(link, NULL, path); }
-
-int ap_comm_writeBlockFile(int link, const uint8_t *cmd, const uint8_t *path) { return send_file_block(link, cmd, path); }
-
-int ap_comm_writeBlock(int link, const uint8_t *cmd, const uint8_t *buf, int size) {
-    link_t *l = get_link(link);
-    if (!l || !buf || size < 0) return V_LOST;
-    char *c = cmd ? in_str(cmd) : NULL;
-    int r = send_block(l, c, NULL, buf, size);
-    free(c);
-    return r;
-}
-
-/* Receives one block; its payload goes to out (a FILE) or to buf (at most size bytes). */
-static int recv_block(link_t *l, FILE *out, uint8_t *buf, int size, int *ret) {
+/* Receives one block into out. */
+static int recv_block(link_t *l, FILE *out) {
     int tmo = link_tmo(l), r;
     if ((r = need(l, 2, tmo)) != V_OK) return r;
     if (l->buf[0] != '#' || l->buf[1] < '1' || l->buf[1] > '9') {
@@ -344,44 +326,27 @@ static int recv_block(link_t *l, FILE *out, uint8_t *buf, int size, int *ret) {
     while (done < n) {
         if (l->len == 0 && (r = fill(l, tmo)) != V_OK) return r;
         size_t k = l->len < (size_t)(n - done) ? l->len : (size_t)(n - done);
-        if (out && fwrite(l->buf, 1, k, out) != k) return V_SYS;
-        if (buf && done < size) memcpy(buf + done, l->buf, (size_t)(done + (long)k > size ? size - done : (long)k));
+        if (fwrite(l->buf, 1, k, out) != k) return V_SYS;
         consume(l, k);
         done += (long)k;
     }
-    if (ret) *ret = (int)(n < size ? n : size);
     if ((r = need(l, 1, tmo)) != V_OK) return r; /* the END newline */
     if (l->buf[0] == '\n') consume(l, 1);
     return V_OK;
 }
 
-static int write_cmd(link_t *l, const uint8_t *cmd) {
-    if (!cmd) return V_OK;
-    size_t n = in_len(cmd);
-    int r = send_all(l->fd, cmd, n, link_tmo(l));
-    if (r == V_OK && (n == 0 || cmd[n - 1] != '\n')) r = send_all(l->fd, "\n", 1, link_tmo(l));
-    return r;
-}
-
+/* The program writes the query line itself and passes no cmd. */
 int ap_comm_readBlockFile(int link, const uint8_t *cmd, const uint8_t *path) {
+    (void)cmd;
     link_t *l = get_link(link);
     if (!l) return V_LOST;
-    int r = write_cmd(l, cmd);
     char *p = in_str(path);
-    FILE *f = r == V_OK ? open_path(p, "wb") : NULL;
-    if (r == V_OK) r = f ? recv_block(l, f, NULL, 0, NULL) : V_SYS;
+    FILE *f = open_path(p, "wb");
+    int r = f ? recv_block(l, f) : V_SYS;
     if (f) fclose(f);
     trace("readBlockFile %d %s -> %d", link, p, r);
     free(p);
     return r;
-}
-
-int ap_comm_readBlock(int link, const uint8_t *cmd, uint8_t *buf, int size, int *ret) {
-    link_t *l = get_link(link);
-    if (ret) *ret = 0;
-    if (!l || !buf) return V_LOST;
-    int r = write_cmd(l, cmd);
-    return r == V_OK ? recv_block(l, NULL, buf, size, ret) : r;
 }
 
 /* One request and its one-line reply on a short-lived connection, within the deadline. */

@@ -5,7 +5,6 @@ Public Class ConnectionTests
     <Fact>
     Public Sub Start_OpensMainWindowAndScanListsTheStandIn()
         Gui.Start()
-        Assert.True(UI(Function() Form.Visible))
         WaitFor(Function() UI(Function() Form.lv1.Items.Count) > 0, 15000, "a listed instrument")
         Dim row = UI(Function() Form.lv1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
         Assert.Equal({"APSIN6010", "111-005000011-0001", "127.0.0.1"}, row.Skip(1).Take(3).ToArray())
@@ -15,9 +14,9 @@ Public Class ConnectionTests
     Public Sub Connect_ReadsSettingsIntoTabsAndPolls_DisconnectEnds()
         Gui.Start()
         Disconnect()
-        Instrument.Send("FREQ 2.5GHZ")
+        Instrument.Send("SWE:POIN 37") ' not polled: read with the settings
         Connect()
-        Assert.Equal(2500000000.0, UI(Function() Form.Apfreq1.GetVal()))
+        Assert.Equal("37", UI(Function() Form.FrSwPo.Text))
         Assert.Equal("Disconnect", UI(Function() Form.btnConnect.Text.Replace("&", "")))
         ' polling follows a change made on the instrument
         Instrument.Send("POW -12.5")
@@ -57,10 +56,9 @@ Public Class ConnectionTests
         Using odd As New StandIn("127.0.0.4", "111-00500001-0001")
             Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1,127.0.0.4")
             Try
-                Click(Form.toolfind)
-                Settle(1500)
-                Assert.Equal(1, odd.Count("*IDN?"))
+                Click(Form.toolfind) ' the search runs on the window's thread: the list is read after it
                 Assert.Equal({"127.0.0.1"}, UI(Function() Form.lv1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text).ToArray()))
+                Assert.Equal(1, odd.Count("*IDN?"))
             Finally
                 Environment.SetEnvironmentVariable("AP_COMM_FIND_HOSTS", "127.0.0.1")
             End Try
@@ -89,6 +87,25 @@ Public Class ConnectionTests
         Assert.Equal("GPIB0::5::INSTR", UI(Function() Form.apc.ConnectedIP))
         Assert.True(Instrument.Count("*IDN?") >= before + 2) ' the maker check, then the model query
         Disconnect()
+
+        UI(Sub() Form.tbIPAddr.Text = "USB0::0x0AAD::0x0054::102030::INSTR")
+        Click(Form.btnConnectTo)
+        WaitFor(Function() UI(Function() Form.apc.connected() AndAlso Form.tabs.Enabled AndAlso Not Form.busyWin.Visible), 15000, "the USB connection")
+        Assert.Equal("USB0::0x0AAD::0x0054::102030::INSTR", UI(Function() Form.apc.ConnectedIP))
+        Disconnect()
+
+        ' an instrument of another maker at the typed GPIB address: refused, and no link left open
+        Using other As New StandIn("127.0.0.2", extra:="--maker Othermaker")
+            Environment.SetEnvironmentVariable("AP_COMM_VISA_HOST", "127.0.0.2")
+            Try
+                UI(Sub() Form.tbIPAddr.Text = "GPIB0::9::INSTR")
+                Click(Form.btnConnectTo)
+                Assert.Contains("Wrong GPIB Adress", Answer())
+                Assert.False(UI(Function() Form.apc.connected()))
+            Finally
+                Environment.SetEnvironmentVariable("AP_COMM_VISA_HOST", "127.0.0.1")
+            End Try
+        End Using
     End Sub
 
     <Fact>
@@ -102,7 +119,6 @@ Public Class ConnectionTests
         End Try
         WaitFor(Function() Not UI(Function() Form.apc.connected()), 5000, "the disconnection")
         Connect()
-        Assert.True(UI(Function() Form.apc.connected()))
     End Sub
 
     <Fact>

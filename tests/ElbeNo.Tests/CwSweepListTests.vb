@@ -68,7 +68,7 @@ Public Class CwSweepListTests
                Form.cbSweDelAuto_tbFreq.Checked = False
                Form.FrSwOffT.Text = "0"
                Form.FrSwDwTi.Text = dwellMs
-               Form.FrSwPo.Text = "11"
+               Form.FrSwPo.Text = "21"
                Form.FrSwRep.Text = repeat
                Form.FrSwInf.Checked = infinite
                Form.rblog.Checked = True
@@ -87,13 +87,13 @@ Public Class CwSweepListTests
         Click(Form.btnsweep)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "SWE", 5000, "the sweep")
         Assert.Equal("LOG", Instrument.Query("SWE:SPAC?"))
-        Assert.Equal("11", Instrument.Query("SWE:POIN?"))
+        Assert.Equal("21", Instrument.Query("SWE:POIN?"))
         WaitFor(Function() UI(Function() Form.btnsweep.Text) <> "ON", 8000, "the single sweep's end")
         Assert.Equal("FIX", Instrument.Query("FREQ:MODE?"))
         SetFreqSweep("10", "1", True)
         Click(Form.btnsweep)
         WaitFor(Function() Instrument.Query("SWE:COUN?") = "INF" AndAlso Instrument.Query("FREQ:MODE?") = "SWE", 5000, "the endless sweep")
-        Settle(1200)
+        NextPoll(n:=3) ' longer than a single sweep of the instrument
         Assert.Equal("ON", UI(Function() Form.btnsweep.Text))
         Click(Form.btnsweep)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "FIX", 5000, "the stopped sweep")
@@ -101,8 +101,13 @@ Public Class CwSweepListTests
     End Sub
 
     <Fact>
-    Public Sub PowerSweep_SingleEndsByItself()
+    Public Sub PowerSweep_StartIsReadOnTheFirstConnection_SingleEndsByItself()
+        Gui.Start()
+        Disconnect()
+        Instrument.Send("POW:STAR -20")
+        UI(Sub() Form.apPowStar.MinVal = 0) ' the designer's range, as a run's first connection finds it
         Connect()
+        Assert.Equal(-20.0, UI(Function() Form.apPowStar.GetVal()))
         UI(Sub()
                Form.apPowStar.SetVal(-10.5, True)
                Form.apPowStop.SetVal(5, True)
@@ -214,7 +219,7 @@ Public Class CwSweepListTests
                                                     WaitFor(Function() dual.Query("SOUR2:FREQ?") = "2400000000", 3000, "channel 2 following at its offset")
                                                     Dim min2 = UI(Function() Form.apfreq2.MinVal)
                                                     UI(Sub() Form.apfreq1b.SetVal(min2 + 1000, False)) ' channel 2 would fall below its range
-                                                    Settle()
+                                                    NextPoll(dual)
                                                     Assert.Equal(2500000000.0, UI(Function() Form.apfreq1b.GetVal()))
                                                     Assert.Equal("2500000000", dual.Query("FREQ?"))
                                                     Check(Form.cbFreqLock, False)

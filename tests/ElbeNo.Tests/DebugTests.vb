@@ -57,9 +57,9 @@ Public Class DebugTests
                          WaitFor(Function() UI(Function() Form.lblBatteryVoltage.BackColor = Color.OrangeRed AndAlso Form.pbBattery.Value = 0), 5000, "a low battery marked")
                          Assert.Equal("Step Attenuator Tax = 12", UI(Function() Form.lblTaxVal.Text))
                          Click(Form.btnPolldis)
-                         Settle(700)
+                         WaitFor(Function() Not UI(Function() Form.apc.Busy), 3000, "the queued polls sent")
                          Dim n = Polls()
-                         Settle(1000)
+                         Settle(1000) ' three poll periods, in which no poll may come
                          Assert.Equal(n, Polls())
                          Click(Form.btnPolldis)
                          WaitFor(Function() Polls() > n, 3000, "polling again")
@@ -89,6 +89,7 @@ Public Class DebugTests
                             End Sub)
                          Click(Form.btnDbgSendSerialno)
                          WaitFor(Function() Instrument.Count("DIAG:SN 111-005000011-0001,111-005000011-0002") = 1, 3000, "DIAG:SN")
+                         Instrument.Send("POW:ALC ON") ' so that OFF shows (an unset key answers 0)
                          Click(Form.btnPowAlcDebug)
                          WaitFor(Function() Instrument.Query("POW:ALC?") = "0", 3000, "POW:ALC OFF")
                          Click(Form.btnPowAlcDebug)
@@ -160,6 +161,25 @@ Public Class DebugTests
                                                                  End Sub, "--fw 0.4.20")
                          Click(Form.toolfind)
                          Connect()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelSel_ManualBoxesSetTheModel_AutoReadsItAgain_RfStillSwitches()
+        WithDebugGui(Sub()
+                         Instrument.Send("OUTP:STAT OFF")
+                         Check(Form.cbModelAuto, False)
+                         Check(Form.cbModel6G, False)
+                         Check(Form.cb20g, True)
+                         Assert.Equal(ElbeNo.serial_def.DeviceModel_def.APSIN20G, UI(Function() Form.device_list.serial.DeviceModel))
+                         Check(Form.cbModelAuto, True) ' the model from *IDN? again
+                         WaitFor(Function() UI(Function() Form.cbModel6G.Checked AndAlso Not Form.cb20g.Checked), 5000, "the model read again")
+                         Idle()
+                         Assert.Equal("RF OFF", UI(Function() Form.btnrfonoff.Text))
+                         Click(Form.btnrfonoff)
+                         WaitFor(Function() Instrument.Query("OUTP:STAT?") = "1", 3000, "OUTP:STAT ON")
+                         Click(Form.btnrfonoff)
+                         WaitFor(Function() Instrument.Query("OUTP:STAT?") = "0", 3000, "OUTP:STAT OFF")
                      End Sub)
     End Sub
 

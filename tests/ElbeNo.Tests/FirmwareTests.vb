@@ -36,16 +36,18 @@ Public Class FirmwareTests
 
     <Fact>
     Public Sub OnlineOffers_GuiUpdateDownloadsTheInstaller_FirmwareAfterConnectIsSent()
-        Dim files = Path.GetFullPath(Path.Combine(StandIn.BinDir, "..", "..", "..", "..", "stubs", "UpdateServer", "files"))
+        Dim files = Path.Combine(StandIn.StubsDir, "UpdateServer", "files")
         Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(files, "..", "bin", "Debug", "UpdateServer.exe") & """ --port 8189") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Try
             server.StandardOutput.ReadLine()
             Using run As New ProgramRun()
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
-                ' J13: F9 offers the newer GUI; Yes downloads the installer (which cannot run here)
+                ' J13: F9 offers the newer GUI; Yes downloads the installer and hands it to the installer stand-in
                 Dim installer = Path.Combine(run.DataDir, "SignalGeneratorGui", "guiinstaller.msi")
-                run.KeysUntil(Function() File.Exists(installer) AndAlso File.ReadAllBytes(installer).SequenceEqual(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi"))), "the downloaded installer",
-                              "^Fabrikam$", "F9", "^Auto Update$", "Return")
+                Dim log = Path.Combine(run.DataDir, "msiexec.log")
+                run.KeysUntil(Function() File.Exists(log), "the installer started", "^Fabrikam$", "F9", "^Auto Update$", "Return")
+                Assert.Equal(installer, Text.RegularExpressions.Regex.Replace(File.ReadAllText(log).Trim(), "\\+", "/")) ' the program doubles its backslashes
+                Assert.Equal(File.ReadAllBytes(Path.Combine(files, "downloads", "guiinstaller.msi")), File.ReadAllBytes(installer))
             End Using
             Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
                 run.AutoConnectTo("111-005000011-0001")

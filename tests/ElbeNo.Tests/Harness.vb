@@ -16,10 +16,11 @@ Public Class StandIn
     Private reader As StreamReader
 
     Public Shared ReadOnly BinDir As String = Path.GetDirectoryName(GetType(StandIn).Assembly.Location)
+    Public Shared ReadOnly StubsDir As String = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs"))
 
     Public Sub New(host As String, Optional serial As String = "111-005000011-0001", Optional extra As String = "")
         Me.Host = host
-        Dim exe = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "SignalGenerator", "bin", "Debug", "SignalGenerator.exe"))
+        Dim exe = Path.Combine(StubsDir, "SignalGenerator", "bin", "Debug", "SignalGenerator.exe")
         proc = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --host {host} --port {Port} --serial {serial} --sweep-time 0.5 {extra}") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         If proc.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("the stand-in did not start on " & host) ' the banner: it listens now
@@ -266,7 +267,7 @@ Public Module Gui
         Settle(300)
     End Sub
 
-    ''' <summary>Types a path into the open file dialog and presses its Save / Open button.</summary>
+    ''' <summary>Types a path into the open file dialog and presses its Save / Open button; Nothing presses Cancel.</summary>
     Public Sub ChooseFile(path As String)
         Dim dlg As Form = Nothing
         WaitFor(Function()
@@ -282,8 +283,8 @@ Public Module Gui
                                                     Next
                                                 End Sub
                walk(dlg)
-               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-               Dim ok = all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Open")
+               If path IsNot Nothing Then all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+               Dim ok = all.OfType(Of Button)().First(Function(b) If(path Is Nothing, {"Cancel"}, {"Save", "Open"}).Contains(b.Text.Replace("&", "")))
                Later(Sub() ok.PerformClick())
            End Sub)
         Settle()
@@ -309,7 +310,14 @@ Public Module Gui
         Settle(300)
     End Sub
 
-    ''' <summary>Presses a field's digit of weight 10^exponent up (1) or down (-1), as a click on its arrow does.</summary>
+    ''' <summary>Waits for the program's next status polls (n) to reach the instrument: what it sent before them has arrived.</summary>
+    Public Sub NextPoll(Optional dev As StandIn = Nothing, Optional n As Integer = 1)
+        dev = If(dev, Instrument)
+        Dim seen = dev.Count("OUTP:STAT?")
+        WaitFor(Function() dev.Count("OUTP:STAT?") >= seen + n, 5000, "the next status poll")
+    End Sub
+
+    ''' <summary>Steps a field's digit of weight 10^exponent up (1) or down (-1) with its StepDigit, the step a click on the digit's arrow makes.</summary>
     Public Sub StepField(field As ElbeNo.apc_small, exponent As Integer, dir As Integer)
         UI(Sub() field.StepDigit(exponent, dir))
     End Sub
@@ -376,6 +384,8 @@ Public Class ProgramRun
         psi.EnvironmentVariables("AP_COMM_PORT") = StandIn.Port.ToString()
         psi.EnvironmentVariables("http_proxy") = proxy
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("PATH") = StandIn.StubsDir & ":" & Environment.GetEnvironmentVariable("PATH") ' the installer stand-in, as start.sh does
+        psi.EnvironmentVariables("MSIEXEC_LOG") = Path.Combine(DataDir, "msiexec.log")
         Proc = Process.Start(psi)
         Proc.BeginOutputReadLine()
         Proc.BeginErrorReadLine()
@@ -405,14 +415,6 @@ Public Class ProgramRun
             End While
         Next
         Throw New TimeoutException("timed out waiting for " & what)
-    End Sub
-
-    ''' <summary>Clicks at a point of the program's window, as a user does.</summary>
-    Public Sub ClickAt(title As String, x As Integer, y As Integer)
-        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & title & """ mousemove --window %1 " & x & " " & y & " click 1") With {.UseShellExecute = False}
-        psi.EnvironmentVariables("DISPLAY") = display
-        Dim p = Process.Start(psi)
-        If Not p.WaitForExit(10000) Then p.Kill()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ''' <summary>The job queue the jobs rest on (APSINcomm), driven through the program's own apsin_puts while the instrument is held up.</summary>
 <Collection("GUI")>
 Public Class JobQueueTests
@@ -53,7 +51,7 @@ Public Class JobQueueTests
         Connect()
         Later(Sub()
                   Form.apsin_puts("PHAS:ADJ 5 DEG")
-                  Thread.Sleep(500) ' the write is done: its callback waits for this (busy) window
+                  WaitFor(Function() Instrument.Count("PHAS:ADJ 5 DEG") = 1, 5000, "the write") ' done: its callback waits for this (busy) window
                   Form.btnConnect.PerformClick()
               End Sub)
         Assert.True(Form.BeginInvoke(New Action(Sub()

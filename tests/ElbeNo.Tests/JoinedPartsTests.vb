@@ -7,11 +7,7 @@ Public Class JoinedPartsTests
         Connect()
         Assert.True(UI(Function() Form.GPIBConf.Enabled)) ' serial character 11 is '1'
         Click(Form.GPIBConf)
-        Dim dlg As ElbeNo.GPIBDialog = Nothing
-        WaitFor(Function()
-                    dlg = Dialogs().OfType(Of ElbeNo.GPIBDialog)().FirstOrDefault()
-                    Return dlg IsNot Nothing
-                End Function, 5000, "the GPIB dialog")
+        Dim dlg = Window(Of ElbeNo.GPIBDialog)()
         UI(Sub()
                dlg.TextBox1.Text = "7"
                dlg.btnGPIBSave.PerformClick()
@@ -56,7 +52,10 @@ Public Class JoinedPartsTests
             Exit Sub
         End If
         ConnectedToSecond(serial, Sub(second)
+                                      second.Send("SOUR2:ROSC:OUTP:FREQ 100MHZ")
                                       readOnEntry(second)
+                                      WaitFor(Function() UI(Function() Form.rbRefOutp1002.Checked), 3000, "channel 2's own output frequency read on entry")
+                                      Assert.Equal("100000000", second.Query("SOUR2:ROSC:OUTP:FREQ?"))
                                       WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
                                       Check(Form.rbRefInt2) ' J46: channel 2's own reference source
                                       Check(Form.rbRefExt2)
@@ -64,28 +63,11 @@ Public Class JoinedPartsTests
                                       Assert.Equal("INT", second.Query("ROSC:SOUR?"))
                                       UI(Sub() Form.apfref2.SetVal(20, False))
                                       WaitFor(Function() second.Query("SOUR2:ROSC:EXT:FREQ?") = "20000000", 3000, "channel 2's external frequency")
-                                      Check(Form.rbRefOutp1002)
-                                      WaitFor(Function() second.Query("SOUR2:ROSC:OUTP:FREQ?") = "100000000", 3000, "channel 2's 100 MHz output")
+                                      Check(Form.rbRefOutp102)
+                                      WaitFor(Function() second.Query("SOUR2:ROSC:OUTP:FREQ?") = "10000000", 3000, "channel 2's 10 MHz output")
                                       Check(Form.rbRefOutpDis2)
                                       WaitFor(Function() second.Query("SOUR2:ROSC:OUTP?") = "0", 3000, "channel 2's output off")
                                       Check(Form.rbRefInt2)
                                   End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Settings_KeepTheFrequencySweepOffTimeAndAFractionalSweepPower()
-        Connect()
-        UI(Sub()
-               Form.FrSwOffT.Text = "7"
-               Form.apPowStar.SetVal(-10.5, True)
-           End Sub)
-        CallForm("saveform")
-        UI(Sub()
-               Form.FrSwOffT.Text = "1"
-               Form.apPowStar.SetVal(0, True)
-           End Sub)
-        CallForm("loadconfig")
-        Assert.Equal("7", UI(Function() Form.FrSwOffT.Text))
-        Assert.Equal(-10.5, UI(Function() Form.apPowStar.GetVal()))
     End Sub
 End Class

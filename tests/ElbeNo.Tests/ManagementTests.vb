@@ -40,7 +40,7 @@ Public Class ManagementTests
         Assert.StartsWith("Online Help", Answer(DialogResult.Yes))
         Key(Keys.F1)
         Assert.StartsWith("Online Help", Answer(DialogResult.No))
-        Settle()
+        WaitFor(Function() File.Exists(Gui.HelpViewer & ".log"), 5000, "the help address handed on")
         Assert.Empty(Dialogs())
         Dim handed = File.ReadAllLines(Gui.HelpViewer & ".log")
         Assert.Equal({UI(Function() Form.HelpProvider1.HelpNamespace)}, handed)
@@ -110,12 +110,12 @@ Public Class ManagementTests
             Assert.Contains("Saved current settings to memory", Answer())
             Later(Sub() mem.btnSaveFactoryDefaults.PerformClick())
             Assert.Contains("Saved factory defaults to memory", Answer())
-            Instrument.Send("FREQ 3GHZ")
+            Instrument.Send("AM:DEPT 55PCT")
             Later(Sub() mem.btnLoadSettings.PerformClick())
             Assert.Contains("Loaded settings from memory", Answer())
             Assert.Equal(Integer.Parse(before) + 111, Integer.Parse(counts(slot))) ' one more each
         Next
-        WaitFor(Function() UI(Function() Form.Apfreq1.GetVal()) = 3000000000.0, 5000, "the recalled settings read back")
+        WaitFor(Function() UI(Function() Form.apAmDept.GetVal()) = 55, 5000, "the recalled settings read back (AM depth is not polled)")
         Dim rst = Instrument.Count("*RST")
         Later(Sub() mem.btnLoadFactoryDefaults.PerformClick())
         Assert.Contains("Loaded factory default settings", Answer())
@@ -139,16 +139,21 @@ Public Class ManagementTests
     <Fact>
     Public Sub Reset_ConfirmsSendsRstAndRereadsTheDefaults()
         Connect()
-        Instrument.Send("FREQ 3GHZ")
-        WaitFor(Function() UI(Function() Form.Apfreq1.GetVal()) = 3000000000.0, 5000, "the polled frequency")
+        Instrument.Send("AM:DEPT 55PCT")
+        Disconnect()
+        Connect()
+        Assert.Equal(55.0, UI(Function() Form.apAmDept.GetVal()))
         Dim rst = Instrument.Count("*RST")
         Click(Form.resettool)
         Assert.Contains("reload the default settings", Answer(DialogResult.No))
         Assert.Equal(rst, Instrument.Count("*RST"))
         Click(Form.ResetSystemToolStripMenuItem)
         Answer(DialogResult.Yes)
-        WaitFor(Function() UI(Function() Form.Apfreq1.GetVal()) = 1000000000.0, 8000, "the default frequency read back")
+        WaitFor(Function() UI(Function() Form.apAmDept.GetVal()) = 30, 8000, "the default AM depth read back (not polled)")
         Assert.Equal(rst + 1, Instrument.Count("*RST"))
+        ' the link stays open, and the window says so
+        Assert.Equal("Disconnect", UI(Function() Form.btnConnect.Text.Replace("&", "")))
+        Assert.StartsWith("Connection established to 127.0.0.1", UI(Function() Form.txtRecv1.Text))
     End Sub
 
     <Fact>
@@ -170,7 +175,6 @@ Public Class ManagementTests
                box.TextBox1.Text = "guess"
                box.Button1.PerformClick()
            End Sub)
-        Settle()
         Assert.False(UI(Function() Form.DebugVersion))
         Assert.False(UI(Function() Form.tabs.TabPages.Contains(Form.TabPageDebug)))
     End Sub
@@ -184,14 +188,21 @@ Public Class ConfigFileTests
     Public Sub ExportThenImport_RestoresTheSettings_ABadFileTakesTheErrorPath()
         Connect()
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "elbeno-export-" & Guid.NewGuid().ToString("N") & ".gds")
-        UI(Sub() Form.FrSwOffT.Text = "9")
+        UI(Sub()
+               Form.FrSwOffT.Text = "9"
+               Form.apPowStar.SetVal(-10.5, True) ' a fractional sweep power
+           End Sub)
         Click(Form.ExportConfigToolStripMenuItem)
         ChooseFile(file)
         Assert.True(IO.File.Exists(file))
-        UI(Sub() Form.FrSwOffT.Text = "1")
+        UI(Sub()
+               Form.FrSwOffT.Text = "1"
+               Form.apPowStar.SetVal(0, True)
+           End Sub)
         Click(Form.ImportConfigToolStripMenuItem)
         ChooseFile(file)
         Assert.Equal("9", UI(Function() Form.FrSwOffT.Text))
+        Assert.Equal(-10.5, UI(Function() Form.apPowStar.GetVal()))
 
         Dim bad = file & ".bad"
         IO.File.WriteAllText(bad, "not a settings file")
@@ -201,7 +212,15 @@ Public Class ConfigFileTests
         Assert.True(UI(Function() Form.Visible))
         Click(Form.ImportConfigToolStripMenuItem) ' the good file again, for the tests after this one
         ChooseFile(file)
+        ' Cancel in the file dialogs does nothing: no import, no export
+        UI(Sub() Form.FrSwOffT.Text = "1")
+        Click(Form.ImportConfigToolStripMenuItem)
+        ChooseFile(Nothing)
+        Assert.Equal("1", UI(Function() Form.FrSwOffT.Text))
         IO.File.Delete(file)
+        Click(Form.ExportConfigToolStripMenuItem)
+        ChooseFile(Nothing)
+        Assert.False(IO.File.Exists(file))
         IO.File.Delete(bad)
     End Sub
 End Class

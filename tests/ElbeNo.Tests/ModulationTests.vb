@@ -20,7 +20,7 @@ Public Class ModulationTests
         UI(Sub() Form.Appulsewidth1.SetVal(5, False))
         WaitFor(Function() Instrument.Count("PULM:INT:WIDT:JUMP 5" & u) = 1, 3000, "the JUMP")
         WaitFor(Function() Instrument.Count("PULM:INT:WIDT?") > 0, 3000, "the re-read")
-        Settle()
+        NextPoll()
         Dim plain = Instrument.Count("PULM:INT:WIDT 7")
         Instrument.Send("SIM:ERR -222,""Data out of range""")
         UI(Sub() Form.Appulsewidth1.SetVal(7, False))
@@ -52,7 +52,7 @@ Public Class ModulationTests
         UI(Sub() Form.appwPulmIntPer.SetVal(20, False))
         WaitFor(Function() Instrument.Count("PULM:INT:PER:JUMP 20" & u) = 1, 3000, "the period JUMP")
         WaitFor(Function() Instrument.Count("PULM:INT:PER?") > reread, 3000, "the period re-read")
-        Settle()
+        NextPoll()
         Dim plain = Instrument.Count("PULM:INT:PER 30")
         Instrument.Send("SIM:ERR -222,""Data out of range""")
         UI(Sub() Form.appwPulmIntPer.SetVal(30, False))
@@ -73,7 +73,6 @@ Public Class ModulationTests
         Click(Form.btnAMStat)
         WaitFor(Function() Instrument.Query("AM:STAT?") = "1", 3000, "AM on")
         Assert.Equal("0.4", Instrument.Query("AM:DEPT?"))
-        Assert.Equal("INT", Instrument.Query("AM:SOUR?"))
         Assert.Equal("SINE", Instrument.Query("AM:INT:SHAP?"))
         Assert.Equal("1200", Instrument.Query("AM:INT:FREQ?"))
         Instrument.Send("STAT:QUES:MOD:COND 16")
@@ -81,6 +80,10 @@ Public Class ModulationTests
         WaitFor(Function() UI(Function() Form.lblQuesModAm.Text).Contains("decrease output"), 3000, "the AM depth warning")
         Instrument.Send("STAT:QUES:COND 0")
         WaitFor(Function() UI(Function() Form.lblQuesModAm.Text) = "", 3000, "the warning cleared")
+        For Each source In {(Form.rbAmSourExt, "EXT"), (Form.rbAmSourInt, "INT")} ' AM stays on with the new source
+            Check(source.Item1)
+            WaitFor(Function() Instrument.Query("AM:SOUR?") = source.Item2 AndAlso Instrument.Query("AM:STAT?") = "1", 3000, "AM on from " & source.Item2)
+        Next
         Click(Form.btnAMStat)
         WaitFor(Function() Instrument.Query("AM:STAT?") = "0", 3000, "AM off")
     End Sub
@@ -281,6 +284,9 @@ Public Class ModulationTests
         WaitFor(Function() Instrument.Query("CHIR:DIR?") = "DOWN", 3000, "CHIR:DIR DOWN")
         Check(Form.chirpDirUp)
         WaitFor(Function() Instrument.Query("CHIR:DIR?") = "UP", 3000, "CHIR:DIR UP")
+        UI(Sub() Form.ChirpCenterFreq.TypeDigit(3, 9)) ' 9000 MHz typed: held at the 6.1 GHz maximum
+        WaitFor(Function() hz("FREQ:STAR?") = 6050000000.0, 3000, "start and stop from the highest centre")
+        Assert.Equal(6100.0, UI(Function() Form.ChirpCenterFreq.GetVal()))
     End Sub
 
     <Fact>
@@ -300,10 +306,10 @@ Public Class ModulationTests
         Check(Form.rbVorMan)
         Assert.True(UI(Function() Form.Apc_VorAm0.Enabled))
         UI(Sub()
-               Form.Apc_VorAm0.SetVal(30, False)
+               Form.Apc_VorAm0.SetVal(45, False)
                Form.Apc_VorBear.SetVal(90, False) ' sent in radians
            End Sub)
-        WaitFor(Function() Instrument.Query("VOR:AM0?") = "0.3" AndAlso Math.Abs(Double.Parse(Instrument.Query("VOR:BEAR?"), Globalization.CultureInfo.InvariantCulture) - Math.PI / 2) < 0.000001, 3000, "the manual VOR values")
+        WaitFor(Function() Instrument.Query("VOR:AM0?") = "0.45" AndAlso Math.Abs(Double.Parse(Instrument.Query("VOR:BEAR?"), Globalization.CultureInfo.InvariantCulture) - Math.PI / 2) < 0.000001, 3000, "the manual VOR values")
         WaitFor(Function() Math.Abs(UI(Function() Form.Apc_VorBear.GetVal()) - 90) < 0.001, 3000, "the bearing read back in degrees")
         Check(Form.rbLocMan)
         UI(Sub() Form.Apc_IlsAm1.SetVal(20, False))

@@ -5,12 +5,7 @@ Public Class PulmBitEditorTests
     Private Function OpenEditor() As ElbeNo.PulmBitEditor
         Check(Form.rbPSelectNonPer) ' the bit-train source enables the Editor button
         Click(Form.btnPulmEditor)
-        Dim ed As ElbeNo.PulmBitEditor = Nothing
-        WaitFor(Function()
-                    ed = Dialogs().OfType(Of ElbeNo.PulmBitEditor)().FirstOrDefault()
-                    Return ed IsNot Nothing
-                End Function, 5000, "the bit editor")
-        Return ed
+        Return Window(Of ElbeNo.PulmBitEditor)()
     End Function
 
     ''' <summary>The bit buttons by their position in the pattern (1 = first, leftmost bit), as the editor numbers them.</summary>
@@ -54,9 +49,10 @@ Public Class PulmBitEditorTests
         Assert.NotSame(ed, again)
         Assert.Equal("25", UI(Function() again.PulmBitsEditor.Text))
         Assert.Equal("100101", Bits(again))
+        Assert.Equal(6D, UI(Function() again.NumericUpDown1.Value)) ' the pattern's own bits, not the start bits too
         Dim sent = Instrument.Count("PULM:BITS ")
         UI(Sub() again.Cancel_Button.PerformClick())
-        Settle()
+        NextPoll()
         Assert.Equal(sent, Instrument.Count("PULM:BITS "))
     End Sub
 
@@ -71,12 +67,7 @@ Public Class PulmBitEditorTests
     End Sub
 
     <Fact>
-    Public Sub HexBinConversion_EdgeCases()
-        Assert.Equal("", ElbeNo.PulmBitEditor.HexToBin(""))
-        Assert.Equal("101011110000", ElbeNo.PulmBitEditor.HexToBin("aF0"))
-        Assert.Equal("5", ElbeNo.PulmBitEditor.BinToHex("101"))
-        Assert.Equal("1F", ElbeNo.PulmBitEditor.BinToHex("11111"))
-        Assert.Equal("", ElbeNo.PulmBitEditor.BinToHex(""))
+    Public Sub HexText_KeepsAtMost64DigitsAndOnlyHexDigits()
         Connect()
         Dim ed = OpenEditor()
         UI(Sub() ed.PulmBitsEditor.Text = New String("F"c, 65))

@@ -32,7 +32,9 @@ Public Class ValueControlTests
         Assert.Equal(1, Changes(pwr, Sub() pwr.StepDigit(1, 1)))
         Assert.Equal(max, UI(Function() pwr.GetVal()))
         Assert.Equal(0, Changes(pwr, Sub() pwr.StepDigit(0, 1)))
-        UI(Sub() pwr.SetVal(-1000, True))
+        UI(Sub() pwr.SetVal(-1000, True)) ' a value set from code stays as it is; an edit brings it into the range
+        Assert.Equal(-1000.0, UI(Function() pwr.GetVal()))
+        UI(Sub() pwr.StepDigit(0, -1))
         Assert.Equal(UI(Function() pwr.MinVal), UI(Function() pwr.GetVal()))
     End Sub
 
