@@ -1,4 +1,4 @@
-''' <summary>J15, J20, J39, J45, J12: the parts that nothing started, and the settings keys.</summary>
+''' <summary>J15, J20, J39, J45: the parts that nothing started.</summary>
 <Collection("GUI")>
 Public Class JoinedPartsTests
 
