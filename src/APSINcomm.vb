@@ -406,7 +406,7 @@ Public Class APSINcomm
                 Catch e As ThreadAbortException
                     Quit = True
                 Catch e As ThreadInterruptedException
-                    ' close interrupts a callback's wait for the window: the thread ends as on an abort
+                    ' An interrupt from close ends a callback's wait for the window: the thread ends as on an abort.
                     Quit = True
                 End Try
             End While

@@ -17,10 +17,6 @@ Public Class DebugTests
         body()
     End Sub
 
-    Private Shared Function Polls() As Integer
-        Return Instrument.Count("OUTP:STAT?")
-    End Function
-
     <Fact>
     Public Sub DirectAndInteractiveScpi_SendReadQuery()
         WithDebugGui(Sub()
@@ -58,11 +54,11 @@ Public Class DebugTests
                          Assert.Equal("Step Attenuator Tax = 12", UI(Function() Form.lblTaxVal.Text))
                          Click(Form.btnPolldis)
                          WaitFor(Function() Not UI(Function() Form.apc.Busy), 3000, "the queued polls sent")
-                         Dim n = Polls()
+                         Dim n = Instrument.Count("OUTP:STAT?")
                          Settle(1000) ' three poll periods, in which no poll may come
-                         Assert.Equal(n, Polls())
+                         Assert.Equal(n, Instrument.Count("OUTP:STAT?"))
                          Click(Form.btnPolldis)
-                         WaitFor(Function() Polls() > n, 3000, "polling again")
+                         NextPoll() ' polling again
                      End Sub)
     End Sub
 
@@ -143,8 +139,7 @@ Public Class DebugTests
                          WaitFor(Function() File.Exists(back) AndAlso File.ReadAllText(back) = File.ReadAllText(table), 5000, "the raw block received")
                          UI(Sub() Form.sweepwin.Hide()) ' the progress window's Done, as a user closes it
                          ' polling runs again after the transfers
-                         Dim n = Polls()
-                         WaitFor(Function() Polls() > n, 3000, "polling after the transfers")
+                         NextPoll() ' polling after the transfers
                      End Sub)
     End Sub
 
@@ -155,8 +150,7 @@ Public Class DebugTests
                                                                      For Each b In {Form.btnCalUpload, Form.btnSynthlutUpload, Form.btnCalDownload}
                                                                          Click(b)
                                                                          Assert.Contains("Please update firmware first!", Answer())
-                                                                         Dim n = old.Count("OUTP:STAT?")
-                                                                         WaitFor(Function() old.Count("OUTP:STAT?") > n, 3000, "polling after the refusal")
+                                                                         NextPoll(old) ' polling after the refusal
                                                                      Next
                                                                  End Sub, "--fw 0.4.20")
                          Click(Form.toolfind)

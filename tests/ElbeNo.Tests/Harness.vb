@@ -284,8 +284,8 @@ Public Module Gui
                                                 End Sub
                walk(dlg)
                If path IsNot Nothing Then all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-               Dim ok = all.OfType(Of Button)().First(Function(b) If(path Is Nothing, {"Cancel"}, {"Save", "Open"}).Contains(b.Text.Replace("&", "")))
-               Later(Sub() ok.PerformClick())
+               Dim button = all.OfType(Of Button)().First(Function(b) If(path Is Nothing, {"Cancel"}, {"Save", "Open"}).Contains(b.Text.Replace("&", "")))
+               Later(Sub() button.PerformClick())
            End Sub)
         Settle()
     End Sub
