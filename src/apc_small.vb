@@ -5,8 +5,8 @@ Imports System.ComponentModel
 ''' unit. A digit is stepped by its weight (with carry) by clicking above or below it, or with the
 ''' Up/Down keys once it is selected; a selected digit is overwritten by typing 0-9, and '+'/'-'
 ''' set the sign. A user edit is held within MinVal..MaxVal (AllowOverrun wraps a step around);
-''' SetVal keeps the value it is given, as the program clamps its values itself after it changes a
-''' range. SetVal(x, True) sets x silently; a user edit or SetVal(x, False) raises ValueChanged once.
+''' SetVal holds its value only within what the digits (and a sign, if shown) can show, as the
+''' program clamps its values itself after it changes a range. SetVal(x, True) sets x silently; a user edit or SetVal(x, False) raises ValueChanged once.
 ''' </summary>
 <DefaultEvent("ValueChanged")>
 Public Class apc_small
@@ -137,11 +137,12 @@ Public Class apc_small
         RaiseEvent ValueChanged()
     End Sub
 
-    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean, Optional ByVal clamp As Boolean = True)
+    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean, Optional ByVal clamp As Boolean = True) ' clamp: to MinVal..MaxVal, else to the digits
         If Double.IsNaN(value) Then Exit Sub
         Dim res = If(_minStep > 0, _minStep, 10.0 ^ -_dFrac)
         value = Math.Round(Math.Round(value / res) * res, Math.Min(15, _dFrac + 3))
-        If clamp Then value = Math.Max(_min, Math.Min(_max, value))
+        Dim shown = Math.Round(10.0 ^ _dInt - res, Math.Min(15, _dFrac + 3)) ' the largest the digits show
+        If clamp Then value = Math.Max(_min, Math.Min(_max, value)) Else value = Math.Max(If(_useSign, -shown, 0), Math.Min(shown, value))
         Dim changed = value <> _val
         _val = value
         Invalidate()

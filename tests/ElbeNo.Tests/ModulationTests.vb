@@ -290,6 +290,21 @@ Public Class ModulationTests
     End Sub
 
     <Fact>
+    Public Sub Chirp_ASpanWiderThanItsField_IsHeldAtWhatItShows()
+        Gui.Start()
+        Disconnect()
+        Instrument.Send("FREQ:STAR 100MHZ") ' the stand-in's own sweep: a span of 1900 MHz around 1050 MHz
+        Instrument.Send("FREQ:STOP 2GHZ")
+        Connect()
+        Dim hz = Function(q As String) Double.Parse(Instrument.Query(q), Globalization.CultureInfo.InvariantCulture)
+        Assert.Equal(1050.0, UI(Function() Form.ChirpCenterFreq.GetVal()))
+        Assert.Equal(999.999, UI(Function() Form.ChirpFreqSpan.GetVal()))
+        Reveal(Form.ChirpFreqSpan)
+        UI(Sub() Form.ChirpFreqSpan.TypeDigit(2, 1))
+        WaitFor(Function() hz("FREQ:STAR?") = 950000500.0 AndAlso hz("FREQ:STOP?") = 1149999500.0, 3000, "a span of 199.999 MHz")
+    End Sub
+
+    <Fact>
     Public Sub VorAndIls_StartAndStopATestMode_ManualValuesAreSentAndReadBack()
         Connect()
         Check(Form.rbVorNorth)

@@ -32,8 +32,10 @@ Public Class ValueControlTests
         Assert.Equal(1, Changes(pwr, Sub() pwr.StepDigit(1, 1)))
         Assert.Equal(max, UI(Function() pwr.GetVal()))
         Assert.Equal(0, Changes(pwr, Sub() pwr.StepDigit(0, 1)))
-        UI(Sub() pwr.SetVal(-1000, True)) ' a value set from code stays as it is; an edit brings it into the range
-        Assert.Equal(-1000.0, UI(Function() pwr.GetVal()))
+        UI(Sub() pwr.SetVal(-1000, True)) ' a value set from code is held at what the digits show; an edit brings it into the range
+        Assert.Equal(-999.99, UI(Function() pwr.GetVal()))
+        UI(Sub() Form.ChirpFreqSpan.SetVal(-5, True)) ' no sign shown: nothing below zero
+        Assert.Equal(0.0, UI(Function() Form.ChirpFreqSpan.GetVal()))
         UI(Sub() pwr.StepDigit(0, -1))
         Assert.Equal(UI(Function() pwr.MinVal), UI(Function() pwr.GetVal()))
     End Sub
