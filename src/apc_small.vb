@@ -6,7 +6,8 @@ Imports System.ComponentModel
 ''' Up/Down keys once it is selected; a selected digit is overwritten by typing 0-9, and '+'/'-'
 ''' set the sign. A user edit is held within MinVal..MaxVal (AllowOverrun wraps a step around);
 ''' SetVal holds its value only within what the digits (and a sign, if shown) can show, as the
-''' program clamps its values itself after it changes a range. SetVal(x, True) sets x silently; a user edit or SetVal(x, False) raises ValueChanged once.
+''' program clamps its values itself after it changes a range. SetVal(x, True) sets x silently; a
+''' user edit or SetVal(x, False) raises ValueChanged once.
 ''' </summary>
 <DefaultEvent("ValueChanged")>
 Public Class apc_small
