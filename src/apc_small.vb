@@ -138,12 +138,16 @@ Public Class apc_small
         RaiseEvent ValueChanged()
     End Sub
 
-    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean, Optional ByVal clamp As Boolean = True) ' clamp: to MinVal..MaxVal, else to the digits
+    Private Sub ApplyValue(ByVal value As Double, ByVal raise As Boolean, Optional ByVal clamp As Boolean = True)
         If Double.IsNaN(value) Then Exit Sub
         Dim res = If(_minStep > 0, _minStep, 10.0 ^ -_dFrac)
         value = Math.Round(Math.Round(value / res) * res, Math.Min(15, _dFrac + 3))
-        Dim shown = Math.Round(10.0 ^ _dInt - res, Math.Min(15, _dFrac + 3)) ' the largest the digits show
-        If clamp Then value = Math.Max(_min, Math.Min(_max, value)) Else value = Math.Max(If(_useSign, -shown, 0), Math.Min(shown, value))
+        If clamp Then
+            value = Math.Max(_min, Math.Min(_max, value))
+        Else ' within what the digits show, below zero only with a sign
+            Dim shown = Math.Round(10.0 ^ _dInt - res, Math.Min(15, _dFrac + 3))
+            value = Math.Max(If(_useSign, -shown, 0), Math.Min(shown, value))
+        End If
         Dim changed = value <> _val
         _val = value
         Invalidate()
