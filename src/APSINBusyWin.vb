@@ -6,7 +6,7 @@ Imports apcontrol
 ''' </summary>
 Public Class APSINBusyWin
 
-    Private dPeriod As Double
+    Private dPeriod As Double = 3000
     Private dProgValue As Double
     Private dTime As Double
     Private iAPC As APSINcomm = Nothing
@@ -84,7 +84,7 @@ Public Class APSINBusyWin
 
     Public Shadows Sub SetDesktopLocation(ByVal X As Integer, ByVal Y As Integer)
         MyBase.SetDesktopLocation(X, Y)
-        ClientSize = New Size(W, H)
+        Size = New Size(W, H)
     End Sub
 
 
