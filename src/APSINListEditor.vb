@@ -202,6 +202,10 @@ Public Class APSINListEditor
             Exit Sub
         End If
 
+        If (getFilename(selIndex) Is Nothing) Then
+            HandleLoadEmptyList()
+            Exit Sub
+        End If
         apg.apsin_puts("MEM:FILE:LIST:LOAD " & APConv.StrToScpiStr(getFilename(selIndex)))
         ListRAMUpdate()
         apg.busyWin.Show(apg.apc)
@@ -388,6 +392,9 @@ Public Class APSINListEditor
 
     Private Sub ListSendCb(ByVal status As ViStatus)
         apg.sweepwin.Hide()
+        If (status <> ViStatus.VI_SUCCESS) Then
+            MsgBox("Error sending List - " & APConv.ToStr(status), vbCritical + vbOKOnly, "SIGNAL GENERATOR error")
+        End If
         disposeTempRamListFile(ramListFile)
         ProgressObj = Nothing
         ListRAMUpdate()
@@ -451,6 +458,9 @@ Public Class APSINListEditor
 
     Private Sub ListSendMemCb(ByVal status As ViStatus)
         apg.sweepwin.Hide()
+        If (status <> ViStatus.VI_SUCCESS) Then
+            MsgBox("Error sending List - " & APConv.ToStr(status), vbCritical + vbOKOnly, "SIGNAL GENERATOR error")
+        End If
         disposeTempRamListFile(ramListFile)
         ProgressObj = Nothing
         ListRAMUpdate()
@@ -474,6 +484,7 @@ Public Class APSINListEditor
             le = New ListError
             UserfileToListEditor(ramListFile, le)
             apg.sweepwin.Hide()
+            If (le.hasErr()) Then le.Show("Error in received list data:")
         Else
             apg.sweepwin.Hide()
             ' A timeout closes the progress window without a message. All other failures are
@@ -491,6 +502,10 @@ Public Class APSINListEditor
             Dim selIndex = lbMemList.SelectedIndex
             If (selIndex < 0) Then
                 HandleNoListSelectedError()
+                Exit Sub
+            End If
+            If (getFilename(selIndex) Is Nothing) Then
+                HandleLoadEmptyList()
                 Exit Sub
             End If
 
@@ -511,6 +526,7 @@ Public Class APSINListEditor
             le = New ListError
             UserfileToListEditor(ramListFile, le)
             apg.sweepwin.Hide()
+            If (le.hasErr()) Then le.Show("Error in received list data:")
         Else
             apg.sweepwin.Hide()
             If (result <> ViStatus.VI_ERROR_TMO) Then
