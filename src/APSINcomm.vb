@@ -122,8 +122,14 @@ Public Class APSINcomm
 
         ' Signal all pending jobs failed & call their callbacks
         If JobCur IsNot Nothing Then
-            JobCur.Result = ViStatus.VI_ERROR_CONN_LOST
-            JobCur.CallbSub()
+            Try
+                JobCur.Result = ViStatus.VI_ERROR_CONN_LOST
+                JobCur.CallbSub()
+            Catch ex As Exception
+                If My.Forms.ElbeNo.DebugVersion Then
+                    MsgBox("Warning in Thread 1 at 3: " & ex.Message)
+                End If
+            End Try
         End If
         While (JobQueue.Count > 0)
             Dim Job As APSINAsyncFun = CType(JobQueue.Dequeue(), APSINAsyncFun)
@@ -294,12 +300,15 @@ Public Class APSINcomm
         CommdebugWindow = New commdebug()
         CommdebugWindow.Show(Me)
 
+        If debugtimer IsNot Nothing Then debugtimer.Dispose()
         debugtimer = New System.Windows.Forms.Timer
         ' Refreshes the queue view every 500 ms.
         debugtimer.Interval = 500
         debugtimer.Start()
     End Sub
     Public Sub DebugClose()
+        If debugtimer IsNot Nothing Then debugtimer.Dispose()
+        debugtimer = Nothing
         CommdebugWindow.Dispose()
         CommdebugWindow = Nothing
     End Sub
