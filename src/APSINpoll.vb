@@ -188,6 +188,10 @@ Public Class APSINpoll
 
         InitPow = True
 
+        InitRefFreq = True
+
+        InitRefFreq2 = True
+
         InitAny = True
     End Sub
 
@@ -298,11 +302,7 @@ Public Class APSINpoll
     Private Sub PollRFOnOffCallback(ByVal status As ViStatus, ByVal rcvStr As String)
         Dim OnOffInt As Integer
         Dim OnOffState As Boolean = RFState
-        Try
-            OnOffInt = APConv.StrToI32(rcvStr)
-        Catch ex As Exception
-
-        End Try
+        If Not Int32.TryParse(rcvStr, OnOffInt) Then OnOffInt = -1
         If OnOffInt = 1 Then
             OnOffState = True
         ElseIf OnOffInt = 0 Then
@@ -573,9 +573,9 @@ Public Class APSINpoll
                 ReDim SystErr(0)
                 SystErr(0) = String.Copy(rcvBuf)
             Else
-                ' Growing by one keeps SystErrCnt equal to the new last index.
+                ' Growing by one leaves the new entry at the last index.
                 ReDim Preserve SystErr(SystErr.Length)
-                SystErr(SystErrCnt) = String.Copy(rcvBuf)
+                SystErr(SystErr.Length - 1) = String.Copy(rcvBuf)
             End If
             SystErrCnt += 1
             comm.AJob(New APQUERY("SYST:ERR?", AddressOf PollSystErrCallback))
