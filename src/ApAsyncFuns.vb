@@ -26,17 +26,19 @@ Public Class WRITEFILETOFILE
     End Sub
     Overrides Sub AsyncSub()
         Result = APSINcomm.COMobj.apsin_sock_puts(Me.Caller.sock_id, sndBuf, sndBuf.Length, retCount)
-        ' Only a timeout stops the sequence; any other error status is overwritten by the next
-        ' call, so Result holds the status of the last step.
+        ' Any error status stops the sequence, so Result holds the status of the failed step or
+        ' of the last step.
         If Result = ViStatus.VI_ERROR_TMO Then
             Me.Caller.Parent.Invoke(Me.Caller.RaiseTimeoutSync)
             Return
         End If
+        If Result <> ViStatus.VI_SUCCESS Then Return
         Result = APSINcomm.COMobj.apsin_sock_putfile(Me.Caller.sock_id, Me.Path, p_obj.a)
         If Result = ViStatus.VI_ERROR_TMO Then
             Me.Caller.Parent.Invoke(Me.Caller.RaiseTimeoutSync)
             Return
         End If
+        If Result <> ViStatus.VI_SUCCESS Then Return
         sndBuf = System.Text.Encoding.Default.GetBytes("syst:err:all?" + Environment.NewLine)
         ' Makes room for the error-queue reply; it is trimmed to retCount below so the callback
         ' string has no trailing zero bytes.
@@ -51,8 +53,7 @@ Public Class WRITEFILETOFILE
             Me.Caller.Parent.Invoke(Me.Caller.RaiseTimeoutSync)
             Return
         End If
-        ' Reached only without a timeout; after an early timeout the callback decodes the
-        ' untrimmed buffer.
+        ' Reached only without an early stop; after one the callback decodes the untrimmed buffer.
         Array.Resize(Me.rcvBuf, retCount)
     End Sub
     Overrides Sub CallbSub()

@@ -145,9 +145,8 @@ Public Class allCom
     Function apsin_sock_putfile(ByVal sock_id As Integer, ByVal path() As Byte, ByRef progress As Double) As ViStatus Implements comInterface.apsin_sock_putfile
         ' progress is set only before and after the native call, never in between.
         progress = 0.5
-        ' Not CBool inverts the native result, and True converts to -1. A nonzero native return
-        ' becomes 0, and a native 0 becomes -1.
-        Dim res As ViStatus = Not CBool(ap_comm_writeBlockFile_apHeader(sock_id, path))
+        ' The native result is passed on as send_binary does: 0 is success.
+        Dim res As ViStatus = ap_comm_writeBlockFile_apHeader(sock_id, path)
         progress = 1.0
         Return res
     End Function
