@@ -68,6 +68,7 @@ Partial Public Class PulmBitEditor
                             btn.Checked = False
                             btn.Visible = False
                         Else
+                            RemoveHandler btn.CheckedChanged, AddressOf myButton_click
                             AddHandler btn.CheckedChanged, AddressOf myButton_click
                             btn.Visible = True
                             If Erg <> "" Then
@@ -138,6 +139,7 @@ Partial Public Class PulmBitEditor
                             btn.Checked = False
                             btn.Visible = False
                         Else
+                            RemoveHandler btn.CheckedChanged, AddressOf myButton_click
                             AddHandler btn.CheckedChanged, AddressOf myButton_click
                             btn.Visible = True
                             btn.Enabled = True
@@ -165,6 +167,7 @@ Partial Public Class PulmBitEditor
             scr = True
             PulmBitsEditor.Text = Mid(modString, 1, 64)
             PulmBitsEditor.Select(PulmBitsEditor.Text.Length, 0)
+            showBinString(HexToBin(PulmBitsEditor.Text), 0)
             scr = False
             Exit Sub
         End If
