@@ -52,12 +52,15 @@ Public Class DeviceList
     Public Sub removeDevice(ByVal number As Integer)
         If number = conDev Then
             conDev = -1
+        ElseIf number >= 0 AndAlso number < conDev Then
+            conDev -= 1
         End If
         Me.Device.RemoveAt(number)
         members = Me.Device.Count
     End Sub
     Public Sub clear_list()
         Me.Device.Clear()
+        conDev = -1
         members = Me.Device.Count
     End Sub
     ''' <summary>
@@ -202,14 +205,14 @@ Public Class serial_def
             DeviceModel = APConv.StrToI32(str(0)(1))
             DeviceControl = APConv.StrToI32(str(0)(2))
             ControlDisp = APConv.StrToI32(str(1)(0))
-            ControlHC = APConv.StrToI32(str(1)(0))
-            Controller = APConv.StrToI32(str(1)(0))
-            DDS = APConv.StrToI32(str(1)(0))
-            OUT = APConv.StrToI32(str(1)(0))
-            OUT_20G = APConv.StrToI32(str(1)(0))
-            batterie = APConv.StrToI32(str(1)(0))
-            PE = APConv.StrToI32(str(1)(0))
-            GPIB = APConv.StrToI32(str(1)(0))
+            ControlHC = APConv.StrToI32(str(1)(1))
+            Controller = APConv.StrToI32(str(1)(2))
+            DDS = APConv.StrToI32(str(1)(3))
+            OUT = APConv.StrToI32(str(1)(4))
+            OUT_20G = APConv.StrToI32(str(1)(5))
+            batterie = APConv.StrToI32(str(1)(6))
+            PE = APConv.StrToI32(str(1)(7))
+            GPIB = APConv.StrToI32(str(1)(8))
         End If
     End Sub
 End Class

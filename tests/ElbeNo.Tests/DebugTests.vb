@@ -168,6 +168,7 @@ Public Class DebugTests
                          Assert.Equal(ElbeNo.serial_def.DeviceModel_def.APSIN20G, UI(Function() Form.device_list.serial.DeviceModel))
                          Check(Form.cbModelAuto, True) ' the model from *IDN? again
                          WaitFor(Function() UI(Function() Form.cbModel6G.Checked AndAlso Not Form.cb20g.Checked), 5000, "the model read again")
+                         Assert.Equal("1", UI(Function() Form.tbPEVersion.Text)) ' the 8th digit of the serial's middle group
                          Idle()
                          Assert.Equal("RF OFF", UI(Function() Form.btnrfonoff.Text))
                          Click(Form.btnrfonoff)
