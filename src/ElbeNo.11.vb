@@ -111,7 +111,7 @@ Partial Public Class ElbeNo
         device_list.addDevice(dev)
         'GuiUpdate
         update_listview(device_list)
-        Return CustomID
+        Return CustomID + 1
     End Function
 
     Private Sub SetGUIDefaults()
@@ -309,6 +309,7 @@ Partial Public Class ElbeNo
         ' 2 as the serial number and 3 as the firmware version.
         If SNSplit.Length <> 4 Then
             MsgBox("Invalid *IDN? response string, firmware update recommended")
+            busyWinDoHide()
             Return
         End If
 
@@ -356,6 +357,7 @@ Partial Public Class ElbeNo
 
     Private Sub ClearErrorQueueCallback(ByVal result As ViStatus, ByVal rcvString As String)
         If result <> ViStatus.VI_SUCCESS Then
+            busyWinDoHide()
             Return
         End If
 
@@ -776,10 +778,16 @@ Partial Public Class ElbeNo
 
 
     Private Sub fmsenscb(ByVal result As ViStatus, ByVal rcvstr As String)
+        If result <> ViStatus.VI_SUCCESS Then
+            Return
+        End If
         setFmSensValue_GUI(APConv.StrToD(rcvstr))
     End Sub
 
     Private Sub fmdevcb(ByVal result As ViStatus, ByVal rcvstr As String)
+        If result <> ViStatus.VI_SUCCESS Then
+            Return
+        End If
         setFmDevValue_GUI(APConv.StrToD(rcvstr))
     End Sub
 
