@@ -158,7 +158,7 @@ Partial Public Class ElbeNo
         If result = apcontrol.ViStatus.VI_SUCCESS Then
             If APConv.StrToB(rcvstr) And (Not (conflictsList.Contains("PM INT") Or conflictsList.Contains("PM EXT"))) Then
                 setBtnOn(btnPmStat)
-                If rbFmpmSourExt.Checked = True Then
+                If rbPmExt.Checked = True Then
                     setSLM(SLMEnum.PM_EXT)
                 Else
                     setSLM(SLMEnum.PM_INT)
@@ -531,9 +531,11 @@ Partial Public Class ElbeNo
             Dim outerdiv As String = ""
 
             Dim index As Integer = update_content.IndexOf("<div class=""art-article"">")
+            If index < 0 Then Return class_str
 
             outerdiv = update_content.Substring(index + "<div class=""art-article"">".Length)
             index = outerdiv.IndexOf("</div>")
+            If index < 0 Then Return class_str
             outerdiv = outerdiv.Substring(0, index)
 
             outerdiv = outerdiv.Replace("<p>", "")
