@@ -119,6 +119,7 @@ Partial Public Class ElbeNo
 
         Catch _Exception As Exception
 
+            Throw
 
         End Try
     End Sub
@@ -131,6 +132,7 @@ Partial Public Class ElbeNo
 
             myReq = WebRequest.Create(URL)
             myResp = myReq.GetResponse
+            myResp.Close()
         Catch ex As Exception
             Return False
         End Try
@@ -267,11 +269,15 @@ Partial Public Class ElbeNo
 
             End If
 
-            btnfind.ForeColor = Color.Black
-            btnfind.BackColor = Color.Transparent
+            btnfind.BeginInvoke(New MethodInvoker(Sub()
+                                                      btnfind.ForeColor = Color.Black
+                                                      btnfind.BackColor = Color.Transparent
+                                                  End Sub))
             Thread.Sleep(500)
-            btnfind.ForeColor = Color.Blue
-            btnfind.BackColor = Color.Yellow
+            btnfind.BeginInvoke(New MethodInvoker(Sub()
+                                                      btnfind.ForeColor = Color.Blue
+                                                      btnfind.BackColor = Color.Yellow
+                                                  End Sub))
         Loop
 
 
