@@ -205,12 +205,12 @@ Partial Public Class ElbeNo
 
             setBtnOff(btnChirpStart)
         Else
-            ' Infinite continuous sweeps with an immediate trigger are run as single sweeps that
+            ' Finite continuous sweeps with an immediate trigger are run as single sweeps that
             ' are watched instead. PTR 0 and NTR 8 make the operation event register latch only
             ' the falling edge of bit 3 (value 8), which marks the end of a sweep in the standard
             ' SCPI operation register. The EVEN? query clears stale events first, and its reply is
             ' thrown away.
-            If rbTrigContOn.Checked And rbTrigSourImm.Checked And FrSwInf.Checked = False Then 'INF Loop Continuos ON (Sweep Start)
+            If rbTrigContOn.Checked And rbTrigSourImm.Checked And chirpCountInf.Checked = False Then 'INF Loop Continuos ON (Sweep Start)
                 apsin_puts("STAT:OPER:PTR 0")
                 apsin_puts("STAT:OPER:NTR 8")
                 apc.AJob(New APQUERY("STAT:OPER:EVEN?", AddressOf APQUERY.DiscResp))

@@ -239,7 +239,8 @@ Public Class ModulationTests
         UI(Sub()
                Form.rbTrigContOn.Checked = True
                Form.rbTrigSourImm.Checked = True
-               Form.FrSwInf.Checked = False
+               Form.FrSwInf.Checked = True ' the frequency sweep's own count has no say here
+               Form.chirpCountInf.Checked = False
            End Sub)
         Click(Form.btnChirpStart)
         WaitFor(Function() Instrument.Query("FREQ:MODE?") = "CHIR", 3000, "the chirp")
