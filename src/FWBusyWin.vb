@@ -34,7 +34,7 @@ Public Class FWBusyWin
 
     Public Overloads Sub SetDesktopLocation(ByVal X As Integer, ByVal Y As Integer)
         MyBase.SetDesktopLocation(X, Y)
-        Me.ClientSize = New System.Drawing.Size(W, H)
+        Me.Size = New System.Drawing.Size(W, H)
     End Sub
 
     ''' <summary>
