@@ -61,7 +61,7 @@ Partial Class GPIBDialog
         '
         'GPIBDialog
         '
-        Me.AcceptButton = Me.btnGPIBDiscard
+        Me.AcceptButton = Me.btnGPIBSave
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(217, 236)

@@ -13,6 +13,13 @@ Public Class JoinedPartsTests
                dlg.btnGPIBSave.PerformClick()
            End Sub)
         WaitFor(Function() Instrument.Query("SYST:COMM:GPIB:ADDR?") = """7""", 3000, "the stored address")
+        Click(Form.GPIBConf)
+        dlg = Window(Of ElbeNo.GPIBDialog)()
+        UI(Sub()
+               dlg.TextBox1.Text = "8"
+               GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dlg, {Keys.Enter}) ' Enter saves
+           End Sub)
+        WaitFor(Function() Instrument.Query("SYST:COMM:GPIB:ADDR?") = """8""", 3000, "the address stored with Enter")
     End Sub
 
     <Fact>
