@@ -111,13 +111,14 @@ Public Class allCom
 
     ''' <summary>
     ''' State is reset before the native close, so comIfAvailable reports False even if the close
-    ''' fails. With mode set, VISA is freed before the link is closed.
+    ''' fails. With mode set, VISA is freed after the link is closed.
     ''' </summary>
     Function close_connection(ByVal sock_id As Integer, ByVal mode As Boolean) As Integer Implements comInterface.close_connection
         connected = False
         this_sock_id = -1
+        Dim closeResult As Integer = ap_comm_close(sock_id)
         If mode Then ap_comm_freeVisa()
-        Return ap_comm_close(sock_id)
+        Return closeResult
     End Function
 
     Function change_status_code(ByVal x As Boolean) As Integer Implements comInterface.change_status_code
