@@ -25,7 +25,7 @@ Public Class ethconf
                     If tbId.Text <> "" Then
                         SaveAndQuit = True
                     Else
-                        If MsgBox("Sending Configuration without device name?", MsgBoxStyle.OkOnly, "No device name.") = MsgBoxResult.Ok Then
+                        If MsgBox("Sending Configuration without device name?", MsgBoxStyle.OkCancel, "No device name.") = MsgBoxResult.Ok Then
                             SaveAndQuit = True
                         End If
                     End If
@@ -42,7 +42,7 @@ Public Class ethconf
                             MsgBox("Please enter all parameters.", MsgBoxStyle.Information, "Parameters")
                         End If
                     Else
-                        If MsgBox("Sending Configuration without device name?", MsgBoxStyle.OkOnly, "No device name.") = MsgBoxResult.Ok Then
+                        If MsgBox("Sending Configuration without device name?", MsgBoxStyle.OkCancel, "No device name.") = MsgBoxResult.Ok Then
                             SaveAndQuit = True
                         End If
                     End If

@@ -67,6 +67,11 @@ Public Class ManagementTests
         WaitFor(Function() UI(Function() dlg.tbIp.Text) = "192.168.0.10", 3000, "the address")
         Assert.Equal("255.255.255.0", UI(Function() dlg.tbSubn.Text))
         Assert.True(UI(Function() dlg.CheckBox1.Checked)) ' DHCP
+        UI(Sub() dlg.tbId.Text = "")
+        Later(Sub() dlg.Button1.PerformClick())
+        Answer() ' restart notice
+        Assert.Contains("Cancel", Answer(DialogResult.Cancel)) ' no device name: the user may decline
+        Assert.Equal(rest, Instrument.Count("SYST:COMM:LAN:REST"))
         UI(Sub()
                dlg.CheckBox1.Checked = False
                dlg.tbIp.Text = "10.0.0.300" ' a mistake the dialog checks
