@@ -26,6 +26,7 @@ Public Class fwcompress
         deScrambleFWPackage(tmpzip)
         Dim fz As New ZipHelper
         fz.ExtractFilesFromZip(tmpzip, dest, "")
+        f.Delete()
         Return 0
     End Function
 
