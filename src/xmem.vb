@@ -113,6 +113,10 @@ Public Class xmem
     End Sub
 
     Private Sub loadFactoryDefaultsCallback(ByVal result As ViStatus, ByVal rcvstr As String)
+        ' The reset changes the device state, so the GUI settings are read back before the
+        ' message.
+        apg.reloadSettings()
+
         MsgBox("Loaded factory default settings")
     End Sub
 

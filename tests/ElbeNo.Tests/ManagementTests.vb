@@ -125,6 +125,7 @@ Public Class ManagementTests
         Later(Sub() mem.btnLoadFactoryDefaults.PerformClick())
         Assert.Contains("Loaded factory default settings", Answer())
         Assert.Equal(rst + 1, Instrument.Count("*RST"))
+        WaitFor(Function() UI(Function() Form.apAmDept.GetVal()) = 30, 5000, "the factory AM depth read back")
         UI(Sub() mem.Close())
     End Sub
 
