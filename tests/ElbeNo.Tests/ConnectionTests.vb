@@ -1,4 +1,4 @@
-''' <summary>J1-J6: the start, finding and connecting instruments, and the link's rules.</summary>
+''' <summary>The start, finding and connecting instruments, and the link's rules.</summary>
 <Collection("GUI")>
 Public Class ConnectionTests
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J25-J36: CW, sweeps and lists.</summary>
+''' <summary>CW, sweeps and lists.</summary>
 <Collection("GUI")>
 Public Class CwSweepListTests
 

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' J49-J61: the debug tab "X" and the status polling. The debug GUI is entered as the program
+''' The debug tab "X" and the status polling. The debug GUI is entered as the program
 ''' enters it at its start: from its own stored state (tool/lastTab in gui_defaults.gds, written
 ''' here), read by lookForDebugMode. F3 leaves it again.
 ''' </summary>

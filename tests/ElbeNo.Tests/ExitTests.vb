@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J11 and J12: leaving the program and what it keeps for the next start (a process of its own).</summary>
+''' <summary>Leaving the program and what it keeps for the next start (a process of its own).</summary>
 <Collection("GUI")>
 Public Class ExitTests
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J22: firmware update from a .tar package (Controller > Update Firmware).</summary>
+''' <summary>Firmware update from a .tar package (Controller > Update Firmware).</summary>
 <Collection("GUI")>
 Public Class FirmwareTests
 
@@ -42,7 +42,7 @@ Public Class FirmwareTests
             server.StandardOutput.ReadLine()
             Using run As New ProgramRun()
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
-                ' J13: F9 offers the newer GUI; Yes downloads the installer and hands it to the installer stand-in
+                ' F9 offers the newer GUI; Yes downloads the installer and hands it to the installer stand-in
                 Dim installer = Path.Combine(run.DataDir, "SignalGeneratorGui", "guiinstaller.msi")
                 Dim log = Path.Combine(run.DataDir, "msiexec.log")
                 run.KeysUntil(Function() File.Exists(log), "the installer started", "^Fabrikam$", "F9", "^Auto Update$", "Return")
@@ -52,7 +52,7 @@ Public Class FirmwareTests
             Using dev As New StandIn("127.0.0.3"), run As New ProgramRun()
                 run.AutoConnectTo("111-005000011-0001")
                 run.Start("127.0.0.3", "http://127.0.0.1:8189")
-                ' J23: after the connect the newer firmware is offered; Yes downloads and sends it
+                ' After the connect the newer firmware is offered; Yes downloads and sends it
                 run.KeysUntil(Function() dev.Count("DIAG:FW:UPD") = 1, "the online firmware sent", "^Firmware Update$", "Return")
                 Using md5 = Security.Cryptography.MD5.Create()
                     Dim pkg = File.ReadAllBytes(Path.Combine(files, "downloads", "APSIN6010.tar"))

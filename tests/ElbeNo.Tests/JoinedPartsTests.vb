@@ -1,4 +1,4 @@
-''' <summary>J15, J20, J39, J45: the parts that nothing started.</summary>
+''' <summary>The parts that nothing started.</summary>
 <Collection("GUI")>
 Public Class JoinedPartsTests
 
@@ -64,7 +64,7 @@ Public Class JoinedPartsTests
                                       WaitFor(Function() UI(Function() Form.rbRefOutp1002.Checked), 3000, "channel 2's own output frequency read on entry")
                                       Assert.Equal("100000000", second.Query("SOUR2:ROSC:OUTP:FREQ?"))
                                       WaitFor(Function() second.Count("SOUR2:ROSC:OUTP?") > 0, 3000, "the channel 2 queries")
-                                      Check(Form.rbRefInt2) ' J46: channel 2's own reference source
+                                      Check(Form.rbRefInt2) ' channel 2's own reference source
                                       Check(Form.rbRefExt2)
                                       WaitFor(Function() second.Query("SOUR2:ROSC:SOUR?") = "EXT", 3000, "SOUR2:ROSC:SOUR EXT")
                                       Assert.Equal("INT", second.Query("ROSC:SOUR?"))

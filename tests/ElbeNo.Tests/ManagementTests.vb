@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J7-J12, J14, J16-J19, J21, J24: the shell and the instrument management jobs.</summary>
+''' <summary>The shell and the instrument management jobs.</summary>
 <Collection("GUI")>
 Public Class ManagementTests
 
@@ -186,7 +186,7 @@ Public Class ManagementTests
     End Sub
 End Class
 
-''' <summary>J12: Info > Export / Import Config through the program's file dialogs.</summary>
+''' <summary>Info > Export / Import Config through the program's file dialogs.</summary>
 <Collection("GUI")>
 Public Class ConfigFileTests
 

@@ -1,4 +1,4 @@
-''' <summary>J37, J39-J44, J46-J48: modulation, reference channel 2, trigger and LF output.</summary>
+''' <summary>Modulation, reference channel 2, trigger and LF output.</summary>
 <Collection("GUI")>
 Public Class ModulationTests
 

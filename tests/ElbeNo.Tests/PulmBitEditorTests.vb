@@ -1,4 +1,4 @@
-''' <summary>J38: the pulse-train bit editor, opened from MODULATION > pulse "Editor".</summary>
+''' <summary>The pulse-train bit editor, opened from MODULATION > pulse "Editor".</summary>
 <Collection("GUI")>
 Public Class PulmBitEditorTests
 
