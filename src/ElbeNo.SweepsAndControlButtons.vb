@@ -257,7 +257,7 @@ Partial Public Class ElbeNo
         stopLSweep()
     End Sub
 
-    Private Sub cbFreqModePow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPowModeList.CheckedChanged
+    Private Sub cbPowModeList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPowModeList.CheckedChanged
         clearSLM(SLMEnum.LIST_POW)
         stopLSweep()
     End Sub

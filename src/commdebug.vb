@@ -16,7 +16,7 @@ Public Class commdebug
         TextBox1.Text = text
     End Sub
 
-    Private Sub commdebug_Load(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub commdebug_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MyParent.DebugClose()
         e.Cancel = True
 
