@@ -284,8 +284,8 @@ Partial Public Class ElbeNo
 
         Try
             If apc.connected Then
-                ' Only the LIST_COMBI flag is taken as "running". Stopping reuses the same
-                ' callback as the end-of-sweep poll.
+                ' LIST_COMBI holds both list bits, so either list flag counts as "running". Stopping
+                ' reuses the same callback as the end-of-sweep poll.
                 If isSLM(SLMEnum.LIST_COMBI) Then 'List is running
                     ListStopCb(OPER_reg.OPER_SWE)
                 Else
