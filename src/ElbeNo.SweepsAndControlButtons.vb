@@ -419,7 +419,7 @@ Partial Public Class ElbeNo
 
         apsinpoll.StopPollStatOperEven()
         ' Restores the base timeout that ListStart raised for long lists.
-        apc.AJob(New APSETTMO(CInt(Int(2000L)), Nothing))
+        apc.AJob(New APSETTMO(2000, Nothing))
         apsin_puts("FREQ:MODE FIX")
         apsin_puts("POW:MODE FIX")
         CwAlcSettings()
