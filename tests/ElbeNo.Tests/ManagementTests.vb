@@ -169,7 +169,7 @@ Public Class ManagementTests
         Click(Form.RestoreFactorySettingsToolStripMenuItem)
         Answer(DialogResult.Yes)
         Assert.Contains("Factory Defaults Restored.", Answer(ms:=15000))
-        Assert.Equal(sds + 1, Instrument.Count("SDS999"))
+        WaitFor(Function() Instrument.Count("SDS999") = sds + 1, 5000, "the last slot cleared") ' the message comes once the lines are written, not run
     End Sub
 
     <Fact>
