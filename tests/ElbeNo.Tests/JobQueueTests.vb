@@ -49,9 +49,10 @@ Public Class JobQueueTests
     <Fact>
     Public Sub Disconnecting_WhileAJobsCallbackWaitsForTheWindow_EndsAndConnectsAgain()
         Connect()
+        Dim sent = Instrument.Count("PHAS:ADJ 5 DEG") ' the full-queue test may have sent it too
         Later(Sub()
                   Form.apsin_puts("PHAS:ADJ 5 DEG")
-                  WaitFor(Function() Instrument.Count("PHAS:ADJ 5 DEG") = 1, 5000, "the write") ' done: its callback waits for this (busy) window
+                  WaitFor(Function() Instrument.Count("PHAS:ADJ 5 DEG") = sent + 1, 5000, "the write") ' done: its callback waits for this (busy) window
                   Form.btnConnect.PerformClick()
               End Sub)
         Assert.True(Form.BeginInvoke(New Action(Sub()
