@@ -75,7 +75,6 @@ Public Class APSINpoll
 
     Public Event evSystErr(ByVal SystErr() As String)
     Private SystErr() As String = Nothing
-    Private SystErrCnt As Integer
 
     Private depth As Integer
     Private active As Boolean
@@ -251,9 +250,7 @@ Public Class APSINpoll
                 comm.AJob(New APQUERY("STAT:OPER?", AddressOf PollStatOperEvenCallback))
             End If
             If PollSystErr Then
-                ' The error callback re-queues SYST:ERR? until the reply code is 0. SystErrCnt
-                ' indexes the entries gathered in this run.
-                SystErrCnt = 0
+                ' The error callback re-queues SYST:ERR? until the reply code is 0.
                 comm.AJob(New APQUERY("SYST:ERR?", AddressOf PollSystErrCallback))
             End If
             If PollContTemp Then
@@ -577,7 +574,6 @@ Public Class APSINpoll
                 ReDim Preserve SystErr(SystErr.Length)
                 SystErr(SystErr.Length - 1) = String.Copy(rcvBuf)
             End If
-            SystErrCnt += 1
             comm.AJob(New APQUERY("SYST:ERR?", AddressOf PollSystErrCallback))
         Else
             If Not SystErr Is Nothing Then
