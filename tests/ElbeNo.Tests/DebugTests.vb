@@ -173,6 +173,7 @@ Public Class DebugTests
                          Assert.Equal("RF OFF", UI(Function() Form.btnrfonoff.Text))
                          Click(Form.btnrfonoff)
                          WaitFor(Function() Instrument.Query("OUTP:STAT?") = "1", 3000, "OUTP:STAT ON")
+                         WaitFor(Function() UI(Function() Form.btnrfonoff.Text) = "RF ON", 3000, "RF ON shown") ' the button sends what its label offers
                          Click(Form.btnrfonoff)
                          WaitFor(Function() Instrument.Query("OUTP:STAT?") = "0", 3000, "OUTP:STAT OFF")
                      End Sub)
