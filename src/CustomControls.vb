@@ -283,6 +283,18 @@ Public Class SerializationHelper
 
 #Region "Helper Methods"
 
+    ' The settings file is read back only into the types that setSerialData writes: any other
+    ' type named in the file is refused before it is built.
+    Private Class SettingsBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Private Shared ReadOnly allowed As Type() = {GetType(guiSettingsSerial), GetType(Dictionary(Of String, String)), GetType(KeyValuePair(Of String, String)), GetType(KeyValuePair(Of String, String)()), EqualityComparer(Of String).Default.GetType()}
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim t As Type = Type.GetType(typeName & ", " & assemblyName, False)
+            If Array.IndexOf(allowed, t) < 0 Then Throw New System.Runtime.Serialization.SerializationException("Type not allowed in the settings file: " & typeName)
+            Return t
+        End Function
+    End Class
+
     Public Shared Function getSerialData(Optional ByVal defaultApplicationPath As String = "") As guiSettingsSerial
         Dim pathToSerial As String
         If Not defaultApplicationPath = "" Then
@@ -297,7 +309,7 @@ Public Class SerializationHelper
         Dim key As Byte() = System.Text.Encoding.UTF8.GetBytes(strEncrypt.Substring(0, 8))
         Using fStream As System.IO.Stream = System.IO.File.Open(pathToSerial, System.IO.FileMode.Open)
             Using cStream As System.IO.Stream = New Security.Cryptography.CryptoStream(fStream, DES.CreateDecryptor(key, dv), Security.Cryptography.CryptoStreamMode.Read)
-                Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New SettingsBinder()}
                 Return DirectCast(formatter.Deserialize(cStream), guiSettingsSerial)
             End Using
         End Using

@@ -216,6 +216,15 @@ Public Class ConfigFileTests
         ChooseFile(bad)
         Assert.Contains("Error while reading stored settings", Answer())
         Assert.True(UI(Function() Form.Visible))
+        ' a settings file holding a type that the program does not write is refused before that type is built
+        Dim foreign = file & ".dir"
+        IO.Directory.CreateDirectory(foreign)
+        ElbeNo.SerializationHelper.setSerialData(New ForeignSettings(), foreign)
+        Click(Form.ImportConfigToolStripMenuItem)
+        ChooseFile(IO.Path.Combine(foreign, "gui_defaults.gds"))
+        Assert.Contains("Error while reading stored settings", Answer())
+        Assert.False(ForeignSettings.Built)
+        IO.Directory.Delete(foreign, True)
         Click(Form.ImportConfigToolStripMenuItem) ' the good file again, for the tests after this one
         ChooseFile(file)
         ' Cancel in the file dialogs does nothing: no import, no export
@@ -228,5 +237,17 @@ Public Class ConfigFileTests
         ChooseFile(Nothing)
         Assert.False(IO.File.Exists(file))
         IO.File.Delete(bad)
+    End Sub
+End Class
+
+''' <summary>Settings of a type of their own, that note when they are read back.</summary>
+<Serializable>
+Public Class ForeignSettings
+    Inherits ElbeNo.guiSettingsSerial
+    Public Shared Built As Boolean
+
+    <Runtime.Serialization.OnDeserialized>
+    Private Sub Read(context As Runtime.Serialization.StreamingContext)
+        Built = True
     End Sub
 End Class
