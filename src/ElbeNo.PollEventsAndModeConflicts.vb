@@ -803,15 +803,17 @@ Partial Public Class ElbeNo
                 Dim file As String = sfd1.FileName
                 If file <> "" Then
                     sweepwin.Show(ProgressObj, FILEDIR.SEND)
-                    ' No completion callback is passed. The progress window is hidden after a
-                    ' fixed one-second pause on the UI thread.
-                    apc.AJob(New READFILETOFILE("diag:cal:read?", file, ProgressObj, Nothing))
-                    Threading.Thread.Sleep(1000)
-                    sweepwin.Hide()
+                    ' The progress window is hidden and polling resumed once the transfer ends.
+                    apc.AJob(New READFILETOFILE("diag:cal:read?", file, ProgressObj, AddressOf readCalCallback))
+                    Exit Sub
                 End If
             End If
         End If
-        ' Polling resumes here whether or not a device was connected or a file was chosen.
+        ' Polling resumes here when no device was connected or no file was chosen.
+        apsinpoll.resu()
+    End Sub
+    Private Sub readCalCallback(ByVal status As ViStatus)
+        sweepwin.Hide()
         apsinpoll.resu()
     End Sub
 

@@ -122,8 +122,20 @@ Public Class DebugTests
                          WaitFor(Function() Instrument.Query("SIM:BLOB? diag:lut:write").StartsWith("4,"), 5000, "the stored synthesizer LUT")
                          Dim back = Path.Combine(Path.GetTempPath(), "elbeno-cal-" & Guid.NewGuid().ToString("N") & ".csv")
                          Click(Form.btnCalDownload)
+                         Dim longest As Long, watching = True ' how long the window leaves a user waiting
+                         Dim watcher = Threading.Tasks.Task.Run(Sub()
+                                                                    While watching
+                                                                        Dim answered = Stopwatch.StartNew()
+                                                                        UI(Function() Form.Visible)
+                                                                        longest = Math.Max(longest, answered.ElapsedMilliseconds)
+                                                                    End While
+                                                                End Sub)
                          ChooseFile(back)
                          WaitFor(Function() File.ReadAllText(back) = File.ReadAllText(table), 5000, "the downloaded table")
+                         watching = False
+                         watcher.Wait()
+                         Assert.True(longest < 700, "the window answers while the table downloads")
+                         WaitFor(Function() Not UI(Function() Form.sweepwin.Visible), 5000, "the progress window hidden once the table is in")
                          UI(Sub()
                                 Form.tbFileTransferCommand.Text = "diag:lut:write"
                                 Form.tbFileTransferFile.Text = table
