@@ -112,7 +112,12 @@ Partial Public Class ElbeNo
         ' thread through Invoke, because controls may be touched only on the thread that created
         ' them.
         args(0) = checkForUpdate(getStrFromPage(), True)
-        target.Invoke(del, args)
+        ' Invoke needs the form's window handle. A check that ends before the form is shown (most
+        ' often a failed download) or after it is closed leaves the update button hidden.
+        Try
+            target.Invoke(del, args)
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     Private Sub searchUpdatesCallback(ByVal newVersionFound As Boolean)
