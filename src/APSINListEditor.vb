@@ -409,9 +409,10 @@ Public Class APSINListEditor
                 ' progress window will be disposed by handler in busywin
                 ProgressObj = New Progress
                 apg.sweepwin.Show(ProgressObj, FILEDIR.SEND)
-                ' With a file name, the write targets a stored list instead of the working list.
-                ' Its callback therefore also refreshes the memory list overview.
-                apg.apc.AJob(New APWRITEBD("MEM:FILE:LIST:WRITE " & APConv.StrToScpiStr(filename), AddressOf ListSendMemCb, ramListFile))
+                ' With a file name, the write targets a stored list instead of the working list,
+                ' named after the user file without its folder and extension. Its callback
+                ' therefore also refreshes the memory list overview.
+                apg.apc.AJob(New APWRITEBD("MEM:FILE:LIST:WRITE " & APConv.StrToScpiStr(IO.Path.GetFileNameWithoutExtension(filename)), AddressOf ListSendMemCb, ramListFile))
             Else
                 le.Show("Error in list file:")
                 disposeTempRamListFile(ramListFile)

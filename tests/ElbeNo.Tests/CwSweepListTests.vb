@@ -195,6 +195,9 @@ Public Class CwSweepListTests
         WaitFor(Function() Instrument.Query("MEM:FILE:LIST? FIRST") = """beta""", 5000, "alpha deleted")
         Click(ed.BtnListDelAll)
         WaitFor(Function() Instrument.Query("MEM:FILE:LIST? FIRST") = """""", 5000, "all deleted")
+        Dim csv = TempCsv("1500000000,-7,0.01,0.001")
+        UI(Sub() ed.ListSendFileToMem(csv)) ' a user file stored as a list named after it
+        WaitFor(Function() Instrument.Query("MEM:FILE:LIST? FIRST") = """" & Path.GetFileNameWithoutExtension(csv) & """", 5000, "the list named after the file")
         Dim saved = Path.Combine(Path.GetTempPath(), "elbeno-saved-" & Guid.NewGuid().ToString("N") & ".csv")
         Check(ed.rbColon)
         Click(ed.btnListSave)
