@@ -287,7 +287,7 @@ Public Class SerializationHelper
     ' type named in the file is refused before it is built.
     Private Class SettingsBinder
         Inherits System.Runtime.Serialization.SerializationBinder
-        Private Shared ReadOnly allowed As Type() = {GetType(guiSettingsSerial), GetType(Dictionary(Of String, String)), GetType(KeyValuePair(Of String, String)), GetType(KeyValuePair(Of String, String)()), EqualityComparer(Of String).Default.GetType()}
+        Private Shared ReadOnly allowed As Type() = {GetType(guiSettingsSerial), GetType(Dictionary(Of String, String)), GetType(KeyValuePair(Of String, String)), EqualityComparer(Of String).Default.GetType()}
         Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
             Dim t As Type = Type.GetType(typeName & ", " & assemblyName, False)
             If Array.IndexOf(allowed, t) < 0 Then Throw New System.Runtime.Serialization.SerializationException("Type not allowed in the settings file: " & typeName)
